@@ -1,0 +1,57 @@
+Partial Class P_Main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents rbOPTPClean As System.Windows.Forms.RadioButton
+    Friend WithEvents scCL As System.Windows.Forms.SplitContainer
+    Friend WithEvents bCLClean As System.Windows.Forms.Button
+    Friend WithEvents llCLOpenLoc As System.Windows.Forms.LinkLabel
+    Friend WithEvents llCLRecom As System.Windows.Forms.LinkLabel
+    Friend WithEvents ilCLPrv As System.Windows.Forms.ImageList
+    Friend WithEvents llCLPro As System.Windows.Forms.LinkLabel
+    Friend WithEvents llCLNone As System.Windows.Forms.LinkLabel
+    Friend WithEvents llCLAll As System.Windows.Forms.LinkLabel
+    Friend WithEvents cmsCLOPLeft As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents tsmiCLOPScan As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmiCLOPRecom As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiCLOPAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiCLOPNone As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmsCLRight As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents tsmiCLClean As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmiCLOpenLoc As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiCLPro As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents llCLExport As System.Windows.Forms.LinkLabel
+    Friend WithEvents tsmiCLExport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents llStop As System.Windows.Forms.LinkLabel
+    Friend WithEvents llPlay As System.Windows.Forms.LinkLabel
+    Friend WithEvents llSelSound As System.Windows.Forms.LinkLabel
+    Friend WithEvents cbPlaySound As System.Windows.Forms.CheckBox
+    Friend WithEvents tbSound As System.Windows.Forms.TextBox
+    Friend WithEvents llOPTD2FCls As System.Windows.Forms.LinkLabel
+    Friend WithEvents llOPTD2FDel As System.Windows.Forms.LinkLabel
+    Friend WithEvents llOPTD2FAdd As System.Windows.Forms.LinkLabel
+    Friend WithEvents bOP As System.Windows.Forms.Button
+    Friend WithEvents lOPTD2FSplitter0 As System.Windows.Forms.Label
+    Friend WithEvents pOP As System.Windows.Forms.Panel
+    Friend WithEvents llOPExport As System.Windows.Forms.LinkLabel
+    Friend WithEvents llOPNone As System.Windows.Forms.LinkLabel
+    Friend WithEvents llOPAll As System.Windows.Forms.LinkLabel
+    Friend WithEvents llOPRecom As System.Windows.Forms.LinkLabel
+    Friend WithEvents bOPOptimize As System.Windows.Forms.Button
+    Friend WithEvents scOP As System.Windows.Forms.SplitContainer
+    Friend WithEvents tvOP As System.Windows.Forms.TreeView
+    Friend WithEvents tlvOP As BRIROVO.UIControl.TListView
+    Friend WithEvents ColumnHeader14 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader15 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chOPCurrent As System.Windows.Forms.ColumnHeader
+    Friend WithEvents lOPSum As System.Windows.Forms.Label
+    Friend WithEvents lOPDescProg As System.Windows.Forms.Label
+    Friend WithEvents bOPAnalyse As System.Windows.Forms.Button
+    Friend WithEvents pOPProgress As System.Windows.Forms.Panel
+    Friend WithEvents lOPProgText As System.Windows.Forms.Label
+    Friend WithEvents chOPType As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chOPItem As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ilOP As System.Windows.Forms.ImageList
+    Friend WithEvents chOPOptimum As System.Windows.Forms.ColumnHeader
+End Class

@@ -1,0 +1,62 @@
+Partial Class P_Main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lD2FCurrent As System.Windows.Forms.Label
+    Friend WithEvents lLicType As System.Windows.Forms.Label
+    Friend WithEvents lLang As System.Windows.Forms.Label
+    Friend WithEvents cmsLangs As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents bOPT As System.Windows.Forms.Button
+    Friend WithEvents lCompLogo As System.Windows.Forms.Label
+    Friend WithEvents pOPT As System.Windows.Forms.Panel
+    Friend WithEvents pOPTButtons As System.Windows.Forms.Panel
+    Friend WithEvents bOPTD2F As System.Windows.Forms.Button
+    Friend WithEvents bOPTFS As System.Windows.Forms.Button
+    Friend WithEvents bOPTAM As System.Windows.Forms.Button
+    Friend WithEvents lOptSplitter As System.Windows.Forms.Label
+    Friend WithEvents pOPTD2F As System.Windows.Forms.Panel
+    Friend WithEvents bOPTD2FReset As System.Windows.Forms.Button
+    Friend WithEvents lOPTD2FSplitter1 As System.Windows.Forms.Label
+    Friend WithEvents pPath As System.Windows.Forms.Panel
+    Friend WithEvents rbShort As System.Windows.Forms.RadioButton
+    Friend WithEvents rbLong As System.Windows.Forms.RadioButton
+    Friend WithEvents cbEmpty As System.Windows.Forms.CheckBox
+    Friend WithEvents pName As System.Windows.Forms.Panel
+    Friend WithEvents rbLongN As System.Windows.Forms.RadioButton
+    Friend WithEvents rbShortN As System.Windows.Forms.RadioButton
+    Friend WithEvents lOPTD2FSplitter2 As System.Windows.Forms.Label
+    Friend WithEvents lSmart4 As System.Windows.Forms.Label
+    Friend WithEvents rbFC As System.Windows.Forms.RadioButton
+    Friend WithEvents pCreated As System.Windows.Forms.Panel
+    Friend WithEvents rbLate As System.Windows.Forms.RadioButton
+    Friend WithEvents rbEarly As System.Windows.Forms.RadioButton
+    Friend WithEvents rbSC As System.Windows.Forms.RadioButton
+    Friend WithEvents lSmart3 As System.Windows.Forms.Label
+    Friend WithEvents nudSize As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lMB As System.Windows.Forms.Label
+    Friend WithEvents lSize As System.Windows.Forms.Label
+    Friend WithEvents lSmart2 As System.Windows.Forms.Label
+    Friend WithEvents cbSys As System.Windows.Forms.CheckBox
+    Friend WithEvents lSmart1 As System.Windows.Forms.Label
+    Friend WithEvents cbSub As System.Windows.Forms.CheckBox
+    Friend WithEvents cbSmart As System.Windows.Forms.CheckBox
+    Friend WithEvents cbHidden As System.Windows.Forms.CheckBox
+    Friend WithEvents lOPTD2FExclude As System.Windows.Forms.Label
+    Friend WithEvents l2 As System.Windows.Forms.Label
+    Friend WithEvents lbOPTD2FExclude As System.Windows.Forms.ListBox
+    Friend WithEvents bOPTD2FSave As System.Windows.Forms.Button
+    Friend WithEvents pFS As System.Windows.Forms.Panel
+    Friend WithEvents tvFS As System.Windows.Forms.TreeView
+    Friend WithEvents lbFSRight As System.Windows.Forms.ListBox
+    Friend WithEvents scFS As System.Windows.Forms.SplitContainer
+    Friend WithEvents ilTV As System.Windows.Forms.ImageList
+    Friend WithEvents lFSChecked As System.Windows.Forms.Label
+    Friend WithEvents lFSHL As System.Windows.Forms.Label
+    Friend WithEvents bFSRef As System.Windows.Forms.Button
+    Friend WithEvents bFSRun As System.Windows.Forms.Button
+    Friend WithEvents bFSRename As System.Windows.Forms.Button
+    Friend WithEvents bFSPath As System.Windows.Forms.Button
+    Friend WithEvents bFSProp As System.Windows.Forms.Button
+    Friend WithEvents cmsFSLeft As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents tsmiFSRename As System.Windows.Forms.ToolStripMenuItem
+
+End Class

@@ -1,0 +1,56 @@
+Partial Class P_Main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents tsmiFSPath As ToolStripMenuItem
+    Friend WithEvents tsmiFSRun As ToolStripMenuItem
+    Friend WithEvents tsmiFSProp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bFSRB As System.Windows.Forms.Button
+    Friend WithEvents bFSDel As System.Windows.Forms.Button
+    Friend WithEvents bFSCopy As System.Windows.Forms.Button
+    Friend WithEvents bFSMove As System.Windows.Forms.Button
+    Friend WithEvents cmsFSRight As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents tsmiFSDel As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiFSRecycle As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiFSCopy As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiFSMove As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents pOPTFS As System.Windows.Forms.Panel
+    Friend WithEvents cbFSNet As System.Windows.Forms.CheckBox
+    Friend WithEvents cbFSCD As System.Windows.Forms.CheckBox
+    Friend WithEvents cbFSSeparator As System.Windows.Forms.ComboBox
+    Friend WithEvents lOPTFSDS As System.Windows.Forms.Label
+    Friend WithEvents bFSSave As System.Windows.Forms.Button
+    Friend WithEvents bFSReset As System.Windows.Forms.Button
+    Friend WithEvents bFSOpt As System.Windows.Forms.Button
+    Friend WithEvents cmsFSReload As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents tsmiFSReloadSel As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiFSReloadAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents pRA As System.Windows.Forms.Panel
+    Friend WithEvents tlvRA As BRIROVO.UIControl.TListView
+    Friend WithEvents chName As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chPath As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chSize As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chTimes As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chType As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chModified As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chCreated As System.Windows.Forms.ColumnHeader
+    Friend WithEvents bRALoc As System.Windows.Forms.Button
+    Friend WithEvents bRADel As System.Windows.Forms.Button
+    Friend WithEvents bRARB As System.Windows.Forms.Button
+    Friend WithEvents bRAPro As System.Windows.Forms.Button
+    Friend WithEvents bRARun As System.Windows.Forms.Button
+    Friend WithEvents pRAFilter As System.Windows.Forms.Panel
+    Friend WithEvents cbRAOthers As System.Windows.Forms.CheckBox
+    Friend WithEvents cbRADirs As System.Windows.Forms.CheckBox
+    Friend WithEvents cbRAComs As System.Windows.Forms.CheckBox
+    Friend WithEvents cbRAVideos As System.Windows.Forms.CheckBox
+    Friend WithEvents cbRAAudio As System.Windows.Forms.CheckBox
+    Friend WithEvents cbRAImages As System.Windows.Forms.CheckBox
+    Friend WithEvents cbRADocs As System.Windows.Forms.CheckBox
+    Friend WithEvents cbRAAll As System.Windows.Forms.CheckBox
+    Friend WithEvents ilRA As System.Windows.Forms.ImageList
+    Friend WithEvents tRA As System.Windows.Forms.Timer
+    Friend WithEvents cmsRA As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents tsmiRARun As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiRALocation As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiRAPro As System.Windows.Forms.ToolStripMenuItem
+End Class
