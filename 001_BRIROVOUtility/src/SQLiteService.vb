@@ -12,7 +12,8 @@ Namespace Global.BRIROVO.Db
         Public Property DbFile As String
 
         Public Sub Connect()
-            _conn = New SqliteConnection("Data Source=" & DbFile)
+            ' SQLite opens the file itself, so backslashes are turned into this system's separator.
+            _conn = New SqliteConnection("Data Source=" & DbFile.Replace("\"c, IO.Path.DirectorySeparatorChar))
             _conn.Open()
         End Sub
 

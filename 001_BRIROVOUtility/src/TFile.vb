@@ -151,7 +151,7 @@ Public Class TFile
     Public Shared Function GetFileIcon(ByVal path As String, ByVal size As IconSize, ByVal linkOverlay As Boolean) As Icon
         Try
             Dim ic As Icon = Icon.ExtractAssociatedIcon(path)
-            If size = IconSize.Small Then Return New Icon(ic, 16, 16)
+            If size = IconSize.Small Then Return Icon.FromHandle(New Bitmap(ic.ToBitmap(), 16, 16).GetHicon())
             Return ic
         Catch ex As Exception
             Return Nothing
