@@ -20,11 +20,14 @@ Public Class LibraryTests
     End Function
 
     <Fact>
-    Public Sub ComparerSortsByNumberTagThenTextAndReversesForDescending()
+    Public Sub ComparerSortsByNumberTagNumberDateOrTextAndReversesForDescending()
         Dim small As ListViewItem = SizeItem("9 KB", 9000), large As ListViewItem = SizeItem("10 MB", 10000000)
         Assert.True(New ListViewItemComparer(1, SortOrder.Ascending).Compare(small, large) < 0)
         Assert.True(New ListViewItemComparer(1, SortOrder.Descending).Compare(small, large) > 0)
-        Assert.True(New ListViewItemComparer(0, SortOrder.Ascending).Compare(New ListViewItem("b"), New ListViewItem("a")) > 0)
+        Dim byText As New ListViewItemComparer(0, SortOrder.Ascending)
+        Assert.True(byText.Compare(New ListViewItem("b"), New ListViewItem("a")) > 0)
+        Assert.True(byText.Compare(New ListViewItem("9"), New ListViewItem("10")) < 0)
+        Assert.True(byText.Compare(New ListViewItem(New Date(2019, 12, 1).ToString()), New ListViewItem(New Date(2020, 1, 2).ToString())) < 0)
     End Sub
 
     <Fact>

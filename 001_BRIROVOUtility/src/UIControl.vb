@@ -35,8 +35,8 @@ Namespace Global.BRIROVO.UIControl
     End Class
 
     ''' <summary>
-    ''' Sorts list items by one column: by number for "BYNUM&lt;number&gt;" tags, else by date or
-    ''' number when both values parse, else as text.
+    ''' Sorts list items by one column: by number for "BYNUM&lt;number&gt;" tags, else by number or
+    ''' date when both values parse, else as text.
     ''' </summary>
     Public Class ListViewItemComparer
         Implements IComparer
@@ -57,10 +57,10 @@ Namespace Global.BRIROVO.UIControl
             Dim dateA, dateB As Date
             If NumberTag(a, numA) AndAlso NumberTag(b, numB) Then
                 result = numA.CompareTo(numB)
-            ElseIf Date.TryParse(a.Text, dateA) AndAlso Date.TryParse(b.Text, dateB) Then
-                result = dateA.CompareTo(dateB)
             ElseIf Double.TryParse(a.Text, numA) AndAlso Double.TryParse(b.Text, numB) Then
                 result = numA.CompareTo(numB)
+            ElseIf Date.TryParse(a.Text, dateA) AndAlso Date.TryParse(b.Text, dateB) Then
+                result = dateA.CompareTo(dateB)
             Else
                 result = String.Compare(a.Text, b.Text)
             End If
