@@ -57,4 +57,12 @@ Partial Class P_Frame
     Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents tsmiAbout As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents lProgress As System.Windows.Forms.Label
+    Friend WithEvents tt As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmiBuy As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiInputKey As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiRetrieve As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tPos As System.Windows.Forms.Timer
+    Friend WithEvents ni As System.Windows.Forms.NotifyIcon
+    Friend WithEvents tResetKH As System.Windows.Forms.Timer
 End Class

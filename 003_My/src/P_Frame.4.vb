@@ -10,7 +10,7 @@ Partial Public Class P_Frame
     Friend WithEvents tsmiEdit As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents bKL As System.Windows.Forms.Button
 
-    Private Sub cmsThemes_ItemClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles cmsThemes.ItemClicked
+    Private Sub cmsThemes_ItemClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles cmsThemes.ItemClicked, tsmiCust.DropDownItemClicked
         ' When the start path ends in "Debug", errors are raised normally; otherwise every failing
         ' statement is skipped and the handler runs on. The other handlers repeat this rule.
         If Not P_Declarer.startPath Like "*Debug" Then On Error Resume Next
@@ -152,11 +152,9 @@ Partial Public Class P_Frame
         LoadSBs()
     End Sub
     ''' <summary>
-    ''' This handler has no Handles clause, so it runs only if it is attached to tBg.Tick with
-    ''' AddHandler. It keeps polling until the key is verified, then shows the license once and
-    ''' stops.
+    ''' It keeps polling until the key is verified, then shows the license once and stops.
     ''' </summary>
-    Private Sub tBg_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tBg_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tBg.Tick
         If Not P_Declarer.startPath Like "*Debug" Then On Error Resume Next
         If P_Declarer.verifiedKey Then
             DisplayLicense(Me)
@@ -164,7 +162,7 @@ Partial Public Class P_Frame
             tBg.Stop()
         End If
     End Sub
-    Private Sub tNews_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tNews_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tNews.Tick
         If Not P_Declarer.startPath Like "*Debug" Then On Error Resume Next
         ' The timer is stopped before any network work, so this runs once, even if a later
         ' statement fails.

@@ -9,7 +9,7 @@ Partial Public Class P_Frame
     ''' that module's MDI child, resizes the frame to fit it, and fills the module's lists on the
     ''' first visit only. Later visits reuse the filled controls.
     ''' </summary>
-    Sub ModuleButtons_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bOP.Click, bCL.Click, bOPT.Click, bSR.Click, bBO.Click, bAM.Click, bRA.Click, bFS.Click, bD2F.Click
+    Sub ModuleButtons_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bOP.Click, bCL.Click, bOPT.Click, bSR.Click, bBO.Click, bAM.Click, bRA.Click, bFS.Click, bD2F.Click, bKL.Click, bTO.Click
 
         ' Outside a path ending in "Debug", every failing statement is skipped and the next one
         ' runs. A missing Firefox profile folder or an unreadable drive then leaves that part
