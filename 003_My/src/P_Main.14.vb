@@ -201,7 +201,7 @@ jump:
         If TypeOf sender Is ToolStripItem Then
             With CType(sender, ToolStripItem)
                 Select Case .Name
-                    Case "tsmiInputKey" : InputKey()
+                    Case "tsmiInputKey" : InputKey(Me, lProgress)
                     Case "tsmiBuy" : Purchase(False)
                     Case "tsmiRetrieve"
                         ' Only these four language codes have their own page; any other language

@@ -3,7 +3,6 @@ Imports BRIROVO
 Partial Public Class P_Main
     Inherits System.Windows.Forms.Form
 
-    Private _showing As Boolean                              '檢查 Show 的時間點，因 MinimumSize 重定義窗體時間早，先行紀錄下來
 
     Private Sub Me_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Error handling is suspended unless startPath ends in "Debug". Outside such a folder, any
