@@ -16,9 +16,10 @@ Public Class IDrive
 
     ''' <summary>The mount whose root is the longest start of the path.</summary>
     Friend Sub New(somePath As String)
-        Dim full As String = Path.GetFullPath(somePath)
+        Dim sep As Char = Path.DirectorySeparatorChar
+        Dim full As String = Path.GetFullPath(somePath).TrimEnd(sep) & sep
         For Each d As DriveInfo In DriveInfo.GetDrives()
-            If full.StartsWith(d.Name, StringComparison.OrdinalIgnoreCase) _
+            If full.StartsWith(d.Name.TrimEnd(sep) & sep, StringComparison.OrdinalIgnoreCase) _
             AndAlso (mount Is Nothing OrElse d.Name.Length > mount.Name.Length) Then mount = d
         Next
     End Sub
