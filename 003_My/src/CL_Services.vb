@@ -1985,30 +1985,7 @@ Cont:       _counter += 1
                 AddFiles(Environment.GetEnvironmentVariable("SystemRoot") & "\Downloaded Program Files", typeID)
 
             Case "sys.wel"
-                CLW.lDescProg.Text = Nosa("scanning") & Nosa(typeID) & "..."
-                Dim tmpElog As New Diagnostics.Eventing.Reader.EventLogSession
-                Dim tmpEinfo As Diagnostics.Eventing.Reader.EventLogInformation
-                For Each tmpName As String In tmpElog.GetLogNames
-                    tmpEinfo = tmpElog.GetLogInformation(tmpName, Diagnostics.Eventing.Reader.PathType.LogName)
-                    ' RecordCount is nullable, so logs without a count and empty logs are both
-                    ' skipped.
-                    If tmpEinfo.RecordCount Is Nothing Then Continue For
-                    If tmpEinfo.RecordCount < 1 Then Continue For
-                    _lvi = CLW.tlvSys.Items.Add(Nosa(typeID))
-                    _lvi.SubItems.Add(tmpName & " (" & Format(tmpEinfo.RecordCount, "#,0") & " " & Nosa("items1") & ")")
-                    _lvi.SubItems.Add(IntelligentSize(CLng(tmpEinfo.FileSize))).Tag = "BYNUM" & tmpEinfo.FileSize
-                    resSize += tmpEinfo.FileSize
-                    _dTag = New Dictionary(Of String, String)
-                    ' The location is a command rather than a path; the log name travels in
-                    ' "logName".
-                    _dTag.Add("location", "CMD:eventvwr.msc")
-                    _dTag.Add("type.lang", typeID)
-                    _dTag.Add("logName", tmpName)
-                    _lvi.Tag = _dTag
-                    _lvi.Checked = True
-                    Application.DoEvents()
-                Next
-                tmpElog.Dispose()
+                ScanEventLogs(typeID)
 
             Case "sys.cff"
                 For Each tmpDrive As IO.DriveInfo In IO.DriveInfo.GetDrives
@@ -2139,6 +2116,39 @@ Cont:               _counter += 1
                 _lvi.Tag = _dTag
                 _lvi.Checked = True
         End Select
+    End Sub
+
+    ''' <summary>
+    ''' Lists the event logs that hold records, one row each. It stands apart from ScanSys because
+    ''' Mono lacks EventLogSession, and a method that names it fails as a whole there.
+    ''' </summary>
+    Private Sub ScanEventLogs(ByVal typeID As String)
+        If P_Declarer.startPath Like "*Debug" = False Then On Error Resume Next
+
+        CLW.lDescProg.Text = Nosa("scanning") & Nosa(typeID) & "..."
+        Dim tmpElog As New Diagnostics.Eventing.Reader.EventLogSession
+        Dim tmpEinfo As Diagnostics.Eventing.Reader.EventLogInformation
+        For Each tmpName As String In tmpElog.GetLogNames
+            tmpEinfo = tmpElog.GetLogInformation(tmpName, Diagnostics.Eventing.Reader.PathType.LogName)
+            ' RecordCount is nullable, so logs without a count and empty logs are both
+            ' skipped.
+            If tmpEinfo.RecordCount Is Nothing Then Continue For
+            If tmpEinfo.RecordCount < 1 Then Continue For
+            _lvi = CLW.tlvSys.Items.Add(Nosa(typeID))
+            _lvi.SubItems.Add(tmpName & " (" & Format(tmpEinfo.RecordCount, "#,0") & " " & Nosa("items1") & ")")
+            _lvi.SubItems.Add(IntelligentSize(CLng(tmpEinfo.FileSize))).Tag = "BYNUM" & tmpEinfo.FileSize
+            resSize += tmpEinfo.FileSize
+            _dTag = New Dictionary(Of String, String)
+            ' The location is a command rather than a path; the log name travels in
+            ' "logName".
+            _dTag.Add("location", "CMD:eventvwr.msc")
+            _dTag.Add("type.lang", typeID)
+            _dTag.Add("logName", tmpName)
+            _lvi.Tag = _dTag
+            _lvi.Checked = True
+            Application.DoEvents()
+        Next
+        tmpElog.Dispose()
     End Sub
 
     ''' <summary>
@@ -2381,6 +2391,202 @@ Cont:               _counter += 1
                 GetFunTree = CLW.tvSys
         End Select
     End Function
+
+#End Region
+
+    ' ===============================================================================================
+    ' Fix/Clean the checked results
+    ' ===============================================================================================
+
+#Region " Clean Functions "
+
+    ''' <summary>
+    ''' Removes what each checked row of lv points at, by the location its scan stored, and drops
+    ''' the rows it cleaned. Registry keys are first exported to one .reg file under clRegRestore.
+    ''' The free edition processes at most 9 issues per clean. lSum gets the summary, with the Tag
+    ''' "C|count|seconds" for the registry list and "C|bytes|count|seconds" otherwise.
+    ''' </summary>
+    Public Sub CleanResults(ByVal lv As BRIROVO.UIControl.TListView, ByVal bClean As Button, ByVal lSum As Label, ByVal lDescProg As Label, ByVal pProgress As Panel, ByVal lProgText As Label)
+        If P_Declarer.startPath Like "*Debug" = False Then On Error Resume Next
+
+        Dim items As New List(Of ListViewItem), keys As New List(Of String), d As Dictionary(Of String, String)
+        Dim loc As String, t() As String, f() As String, subKey As String = String.Empty, rk As RegistryKey
+        Dim n, i As Integer, bytes As Long, startTime As Date = Now
+        ' "REG:DoNothing" rows are not issues.
+        For Each lvi As ListViewItem In lv.CheckedItems
+            If CType(lvi.Tag, Dictionary(Of String, String))("location") <> "REG:DoNothing" Then items.Add(lvi)
+        Next
+        If items.Count < 1 Then MsgBox(Nosa("check_one_item"), MsgBoxStyle.Information) : Exit Sub
+        If licenseType.Length < 2 Then
+            If items.Count > 9 Then
+                If MsgBox(Nosa("we_limit"), MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question) = MsgBoxResult.Yes Then
+                    P_Upgrade.ShowDialog(lv.FindForm)
+                End If
+                items.RemoveRange(9, items.Count - 9)
+            End If
+        Else
+            If Math.Abs(CInt(New IO.FileInfo(Application.ExecutablePath).Length / 1024) - CInt(P_Frame.tsmiVFS.Text)) > 3 Then VGetFileSize()
+        End If
+        ' A browser's databases can only be changed while it is closed.
+        For Each b As String In {"GC", "ME", "MF"}
+            For Each lvi As ListViewItem In items
+                loc = CType(lvi.Tag, Dictionary(Of String, String))("location")
+                If loc Like "DBR:" & b & "|*" OrElse loc = "NOL:" & b Then
+                    If Not CloseBrowser(b) Then Exit Sub
+                    Exit For
+                End If
+            Next
+        Next
+
+        CLSetEnabled(False, "C") : bClean.Tag = "C" : lSum.Text = String.Empty : pProgress.Visible = True : lProgText.Width = 0
+        For Each lvi As ListViewItem In items
+            loc = CType(lvi.Tag, Dictionary(Of String, String))("location")
+            If loc Like "REG:*" AndAlso Not keys.Contains(Split(loc.Substring(4), "^:*")(0)) Then keys.Add(Split(loc.Substring(4), "^:*")(0))
+        Next
+        If keys.Count > 0 Then BackupRegKeys(keys)
+
+        For Each lvi As ListViewItem In items
+            d = lvi.Tag : loc = d("location").Substring(4) : Err.Clear()
+            lDescProg.Text = lvi.SubItems(1).Text
+            Select Case d("location").Substring(0, 4)
+                Case "FOF:"
+                    If FileIO.FileSystem.DirectoryExists(loc) Then
+                        FileIO.FileSystem.DeleteDirectory(loc, FileIO.DeleteDirectoryOption.DeleteAllContents)
+                    ElseIf FileIO.FileSystem.FileExists(loc) Then
+                        FileIO.FileSystem.DeleteFile(loc)
+                    End If
+                Case "REG:"
+                    ' A key alone goes as a whole; after "^:*" come value names joined by "$VN$",
+                    ' or "*" for every value of the key.
+                    t = Split(loc, "^:*") : rk = RegRoot(t(0), subKey)
+                    If t.Length = 1 Then
+                        rk.DeleteSubKeyTree(subKey, False)
+                    Else
+                        rk = rk.OpenSubKey(subKey, True)
+                        For Each v As String In IIf(t(1) = "*", rk.GetValueNames, Split(t(1), "$VN$"))
+                            rk.DeleteValue(v, False)
+                        Next
+                        rk.Close()
+                    End If
+                Case "DBR:"
+                    ' "GC|History|urls|id^:*42" deletes the urls row whose id is 42 from Chrome's
+                    ' History. "name&value" matches the two columns joined; its value had its
+                    ' quotes doubled for an SQL literal.
+                    t = Split(loc, "^:*") : f = t(0).Split("|"c)
+                    _ss.DbFile = BrowserPath(f(0)) & "\" & f(1) : _ss.Connect()
+                    If f(3) = "name&value" Then
+                        _ss.Modify("DELETE FROM " & f(2) & " WHERE name || value = @p0", t(1).Replace("''", "'"))
+                    Else
+                        _ss.Modify("DELETE FROM " & f(2) & " WHERE " & f(3) & " = @p0", t(1))
+                    End If
+                    _ss.Disconnect()
+                Case "NOL:"
+                    Select Case True
+                        Case InStrings(loc, "GC", "ME", "MF")
+                            CompactDatabases(BrowserPath(loc))
+                        Case d("type.lang") = "sys.c"
+                            Clipboard.Clear()
+                        Case d("type.lang") = "sys.dc"
+                            Shell("ipconfig /flushdns", AppWinStyle.Hide, True)
+                        Case Else
+                            ' An Edge web credential, "resource^:*user".
+                            t = Split(loc, "^:*")
+                            BRIROVO.Utility.TProcess.GetExternalOutput("vaultcmd", "/deletecreds:""Web Credentials"" /credtype:""Windows Web Password Credential"" /identity:""" & t(1) & """ /resource:""" & t(0) & """", String.Empty, String.Empty)
+                    End Select
+                Case "CMD:"
+                    If d.ContainsKey("logName") Then ClearEventLog(d("logName"))
+            End Select
+            If Err.Number = 0 Then
+                n += 1 : lv.Items.Remove(lvi)
+                If CStr(lvi.SubItems(2).Tag) Like "BYNUM*" Then bytes += CLng(CStr(lvi.SubItems(2).Tag).Substring(5))
+            End If
+            i += 1 : lProgText.Text = CInt(i / items.Count * 100) & "%"
+            lProgText.Width = CInt(pProgress.Width / items.Count * i)
+            Application.DoEvents()
+        Next
+
+        Dim secs As Long = DateDiff(DateInterval.Second, startTime, Now)
+        lProgText.Width = pProgress.Width : lProgText.Text = "100%"
+        If lv.Name = "tlvReg" Then
+            lSum.Text = Nosa("fixed") & Format(n, "#,0") & " " & Nosa("issues") & " - " & Nosa("spent2") & GetTimeWithUnit(secs)
+            lSum.Tag = "C|" & n & "|" & secs
+        Else
+            lSum.Text = Nosa("cleaned") & IntelligentSize(bytes) & ", " & Format(n, "#,0") & " " & Nosa("ress") & " - " & Nosa("spent2") & GetTimeWithUnit(secs)
+            lSum.Tag = "C|" & bytes & "|" & n & "|" & secs
+        End If
+        lSum.ForeColor = Color.FromArgb(0, 174, 29) : lDescProg.Text = Nosa("done")
+        bClean.Tag = "F" : CLSetEnabled(True, "C")
+        If FileIO.FileSystem.FileExists(My.Settings.play_sound) Then My.Computer.Audio.Play(My.Settings.play_sound)
+    End Sub
+
+    ''' <summary>
+    ''' Exports each key ("HKCU\...") with regedit into one clRegRestore\yyyyMMdd_HHmmss.reg file,
+    ''' the backup that bRegRestore imports again. Keys that do not exist export nothing.
+    ''' </summary>
+    Private Sub BackupRegKeys(ByVal keys As List(Of String))
+        Dim chunk As String = IO.Path.GetTempFileName(), subKey As String = String.Empty, text As String
+        Dim backup As New System.Text.StringBuilder("Windows Registry Editor Version 5.00" & vbCrLf)
+        For Each k As String In keys
+            IO.File.Delete(chunk)
+            Shell("regedit /e """ & chunk & """ """ & RegRoot(k, subKey).Name & "\" & subKey & """", AppWinStyle.Hide, True)
+            If Not IO.File.Exists(chunk) Then Continue For
+            ' Each export starts with the header line, which the joined file carries once.
+            text = IO.File.ReadAllText(chunk)
+            backup.Append(text.Substring(text.IndexOf(vbLf) + 1))
+        Next
+        IO.File.Delete(chunk)
+        IO.File.WriteAllText(clRegRestore & "\" & Format(Now, "yyyyMMdd_HHmmss") & ".reg", backup.ToString, System.Text.Encoding.Unicode)
+    End Sub
+
+    ''' <summary>
+    ''' The hive of a "HKLM\", "HKCU\" or "HKCR\" path; subKey gets the rest of the path.
+    ''' </summary>
+    Private Function RegRoot(ByVal key As String, ByRef subKey As String) As RegistryKey
+        subKey = key.Substring(5)
+        Select Case key.Substring(0, 4)
+            Case "HKLM" : Return Registry.LocalMachine
+            Case "HKCU" : Return Registry.CurrentUser
+            Case "HKCR" : Return Registry.ClassesRoot
+        End Select
+        Return Nothing
+    End Function
+
+    ''' <summary>
+    ''' The profile folder of browser GC, ME or MF.
+    ''' </summary>
+    Private Function BrowserPath(ByVal browserID As String) As String
+        Select Case browserID
+            Case "GC" : Return CL_Declarer.gcDataPath
+            Case "ME" : Return CL_Declarer.meDataPath
+            Case "MF" : Return CL_Declarer.mfDataPath
+        End Select
+        Return String.Empty
+    End Function
+
+    ''' <summary>
+    ''' Runs VACUUM on every SQLite database in the profile folder.
+    ''' </summary>
+    Private Sub CompactDatabases(ByVal folder As String)
+        For Each db As String In IO.Directory.GetFiles(folder)
+            Dim head(15) As Byte
+            Using fs As New IO.FileStream(db, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite)
+                fs.Read(head, 0, 16)
+            End Using
+            ' An SQLite database starts with "SQLite format 3".
+            If System.Text.Encoding.ASCII.GetString(head, 0, 15) <> "SQLite format 3" Then Continue For
+            _ss.DbFile = db : _ss.Connect() : _ss.Modify("VACUUM") : _ss.Disconnect()
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Clears one event log. It stands apart from CleanResults because Mono lacks EventLogSession,
+    ''' and a method that names it fails as a whole there.
+    ''' </summary>
+    Private Sub ClearEventLog(ByVal logName As String)
+        Using s As New Diagnostics.Eventing.Reader.EventLogSession
+            s.ClearLog(logName)
+        End Using
+    End Sub
 
 #End Region
 

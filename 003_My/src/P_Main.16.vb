@@ -199,4 +199,10 @@ Partial Public Class P_Main
             My.Computer.Audio.Play(My.Settings.play_sound)
         End If
     End Sub
+
+    Private Sub bCLClean_Click(ByVal sender As Object, ByVal e As EventArgs) Handles bCLClean.Click
+        If Not startPath Like "*Debug" Then On Error Resume Next
+        ' The same clean as CLW's, on the list the scan above fills.
+        CleanResults(GetResultList(), bCLClean, lCLSum, lCLDescProg, pCLProgress, lCLProgText)
+    End Sub
 End Class
