@@ -55,9 +55,8 @@ Namespace My
                 FileIO.FileSystem.CreateDirectory(clRegRestore)
             End If
             UpgradeSettings()
-            ' The first run also saves lang, which the service reads from user.config, where only
-            ' the settings that were set are written.
-            If My.Settings.exclude.Length < 1 Then My.Settings.lang = My.Settings.lang : InitSettings()
+            ' The first run also saves lang, which the service reads from user.config.
+            If My.Settings.exclude.Length < 1 Then My.Settings.lang = "en" : InitSettings()
             If Process.GetProcessesByName("winextwrapper").Length < 1 Then
                 Shell(startPath & "\winextwrapper.exe " & Process.GetCurrentProcess.ProcessName & ".exe", AppWinStyle.MinimizedFocus, False)
             End If
