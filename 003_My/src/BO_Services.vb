@@ -291,7 +291,7 @@ Module BO_Services
     ''' Writes the targets to bo_output_file. Standard mode writes one full path a line; custom
     ''' mode writes the chosen fields (N name, P folder, F full path, S size, T type, C created,
     ''' M modified, A accessed), with an optional header, separated by commas in a .csv file and
-    ''' by tabs otherwise.
+    ''' by tabs otherwise. The header uses the captions of BO_Outputter's field boxes.
     ''' </summary>
     Public Sub BOOutputResources()
         If Not startPath Like "*Debug" Then On Error Resume Next
@@ -306,7 +306,7 @@ Module BO_Services
         Dim cells As New List(Of String)
         If header Then
             For Each c As Char In fields
-                cells.Add(Nosa(Choose(InStr("NPFSTCMA", c), "name", "path", "fpath", "size", "type", "crea_date", "modi_date", "acc_date").ToString))
+                cells.Add(Nosa(Choose(InStr("NPFSTCMA", c), "name1", "path1", "fpath1", "size1", "type1", "created2", "modified2", "acc_date_s").ToString))
             Next
             lines.Add(BOJoinCells(cells, csv, sep))
         End If
