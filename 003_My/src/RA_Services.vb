@@ -423,6 +423,12 @@ Module RA_Services
 
     End Sub
 
+    Sub RALoadToList()
+    End Sub
+
+    Private Sub RenameItem(ByVal li As ListViewItem)
+    End Sub
+
     Private Sub CopyItems()
         Dim fbdAny As New FolderBrowserDialog
         fbdAny.Description = Nosa("copy_res3")

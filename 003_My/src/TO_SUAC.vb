@@ -1,0 +1,3 @@
+Public Class TO_SUAC
+
+End Class
