@@ -121,7 +121,7 @@ Public Class CLW
         If FileIO.FileSystem.FileExists(My.Settings.play_sound) Then My.Computer.Audio.Play(My.Settings.play_sound)
     End Sub
     ''' <summary>
-    ''' True when any of the named children ("prv.gc." &amp; name) of the browser node is checked.
+    ''' True when any of the named children (node name &amp; "." &amp; name) of the browser node is checked.
     ''' </summary>
     Private Function NodesChecked(ByVal node As TreeNode, ByVal ParamArray names() As String) As Boolean
         For Each n As String In names
@@ -240,6 +240,8 @@ Public Class CLW
     End Sub
     Private Sub tv_AfterSelect(ByVal sender As Object, ByVal e As TreeViewEventArgs) Handles tvReg.AfterSelect, tvSys.AfterSelect, ttvPrv.AfterSelect
         If Not startPath Like "*Debug" Then On Error Resume Next
+        ' The frame fills all three trees at once; only the tree on view describes its node.
+        If sender IsNot GetFunTree() Then Exit Sub
         SelectScanItem(sender, e)
     End Sub
     Private Sub tv_AfterCheck(ByVal sender As Object, ByVal e As TreeViewEventArgs) Handles tvReg.AfterCheck, tvSys.AfterCheck, ttvPrv.AfterCheck

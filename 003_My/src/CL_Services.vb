@@ -2411,7 +2411,7 @@ Cont:               _counter += 1
 
         Dim items As New List(Of ListViewItem), keys As New List(Of String), d As Dictionary(Of String, String)
         Dim loc As String, t() As String, f() As String, subKey As String = String.Empty, rk As RegistryKey
-        Dim n, i As Integer, bytes As Long, startTime As Date = Now
+        Dim n, i As Integer, bytes As Long, startTime As Date
         ' "REG:DoNothing" rows are not issues.
         For Each lvi As ListViewItem In lv.CheckedItems
             If CType(lvi.Tag, Dictionary(Of String, String))("location") <> "REG:DoNothing" Then items.Add(lvi)
@@ -2438,7 +2438,7 @@ Cont:               _counter += 1
             Next
         Next
 
-        CLSetEnabled(False, "C") : bClean.Tag = "C" : lSum.Text = String.Empty : pProgress.Visible = True : lProgText.Width = 0
+        CLSetEnabled(False, "C") : bClean.Tag = "C" : lSum.Text = String.Empty : pProgress.Visible = True : lProgText.Width = 0 : startTime = Now
         For Each lvi As ListViewItem In items
             loc = CType(lvi.Tag, Dictionary(Of String, String))("location")
             If loc Like "REG:*" AndAlso Not keys.Contains(Split(loc.Substring(4), "^:*")(0)) Then keys.Add(Split(loc.Substring(4), "^:*")(0))
@@ -2462,11 +2462,14 @@ Cont:               _counter += 1
                     If t.Length = 1 Then
                         rk.DeleteSubKeyTree(subKey, False)
                     Else
+                        ' A key that is gone holds none of the values any more.
                         rk = rk.OpenSubKey(subKey, True)
-                        For Each v As String In IIf(t(1) = "*", rk.GetValueNames, Split(t(1), "$VN$"))
-                            rk.DeleteValue(v, False)
-                        Next
-                        rk.Close()
+                        If rk IsNot Nothing Then
+                            For Each v As String In IIf(t(1) = "*", rk.GetValueNames, Split(t(1), "$VN$"))
+                                rk.DeleteValue(v, False)
+                            Next
+                            rk.Close()
+                        End If
                     End If
                 Case "DBR:"
                     ' "GC|History|urls|id^:*42" deletes the urls row whose id is 42 from Chrome's
