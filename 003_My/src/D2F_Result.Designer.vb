@@ -77,33 +77,33 @@ Partial Class D2F_Result
         'chName
         '
         Me.chName.Text = "name"
-        Me.chName.Width = 200
+        Me.chName.Width = 170
         '
         'chPath
         '
         Me.chPath.Text = "path"
-        Me.chPath.Width = 260
+        Me.chPath.Width = 250
         '
         'chSize
         '
         Me.chSize.Text = "size"
         Me.chSize.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.chSize.Width = 90
+        Me.chSize.Width = 80
         '
         'chType
         '
         Me.chType.Text = "type"
-        Me.chType.Width = 100
+        Me.chType.Width = 90
         '
         'chCreated
         '
         Me.chCreated.Text = "created"
-        Me.chCreated.Width = 110
+        Me.chCreated.Width = 140
         '
         'chModified
         '
         Me.chModified.Text = "modified"
-        Me.chModified.Width = 110
+        Me.chModified.Width = 140
         '
         'lScanned
         '
@@ -342,7 +342,7 @@ Partial Class D2F_Result
         Me.lClose.AccessibleDescription = "close"
         Me.lClose.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.lClose.ForeColor = System.Drawing.Color.White
-        Me.lClose.Location = New System.Drawing.Point(810, 551)
+        Me.lClose.Location = New System.Drawing.Point(810, 12)
         Me.lClose.Name = "lClose"
         Me.lClose.Size = New System.Drawing.Size(81, 27)
         Me.lClose.TabIndex = 9
