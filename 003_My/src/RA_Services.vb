@@ -423,10 +423,109 @@ Module RA_Services
 
     End Sub
 
+    ''' <summary>
+    ''' Fills the list from the shortcuts in the user's Recent folder, the applications in
+    ''' MuiCache (when cbApps is checked) and the entries added by hand in ra.xml, then drops the
+    ''' rows whose paths have gone.
+    ''' </summary>
     Sub RALoadToList()
+
+        If Not startPath Like "*Debug" Then
+            On Error Resume Next
+        End If
+
+        Dim target As String = String.Empty
+        ' AfterAddedOrLoaded ends this update.
+        RAW.tlv.BeginUpdate()
+
+        Dim recent As String = Environment.GetFolderPath(Environment.SpecialFolder.Recent)
+        ' Where the system names no Recent folder, the one Windows keeps under the roaming
+        ' application data is used.
+        If recent.Length < 1 Then
+            recent = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Microsoft\Windows\Recent"
+        End If
+        If FileIO.FileSystem.DirectoryExists(recent) Then
+            For Each lnk As String In Directory.GetFiles(recent, "*.lnk")
+                ' CheckShortcut is True with an empty target when the shortcut can't be read.
+                If CheckShortcut(lnk, target) AndAlso target.Length > 0 AndAlso TypesFilter(target) Then
+                    RAAddItem(target, lnk, Path.GetFileName(target))
+                End If
+            Next
+        End If
+
+        If RAW.cbApps.Checked Then
+            Dim rk As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Classes\Local Settings\Software\Microsoft\Windows\Shell\MuiCache")
+            If rk IsNot Nothing Then
+                For Each valueName As String In rk.GetValueNames()
+                    ' "C:\Apps\Tool.exe.FriendlyAppName" gives "C:\Apps\Tool.exe". The value name
+                    ' is kept as the shortcut, so RADeleteSC deletes that value.
+                    If valueName.ToLower.Contains(".exe") Then
+                        target = Split(valueName, ".exe", , CompareMethod.Text)(0).Trim & ".exe"
+                        If FileIO.FileSystem.FileExists(target) Then RAAddItem(target, valueName, Path.GetFileName(target))
+                    End If
+                Next
+                rk.Close()
+            End If
+        End If
+
+        For Each xn As XmlElement In xdRA.SelectNodes("/RA_DATA/*[@added = ""Y""]")
+            target = xn.GetAttribute("path")
+            If (FileIO.FileSystem.FileExists(target) OrElse FileIO.FileSystem.DirectoryExists(target)) AndAlso TypesFilter(target) Then
+                RAAddItem(target, "", Path.GetFileName(target), True)
+            End If
+        Next
+
+        For Each li As ListViewItem In RAW.tlv.Items.Cast(Of ListViewItem)().ToList()
+            If Not FileIO.FileSystem.FileExists(li.Name) AndAlso Not FileIO.FileSystem.DirectoryExists(li.Name) Then
+                RAW.tlv.Items.Remove(li)
+            End If
+        Next
+
+        AfterAddedOrLoaded()
+
     End Sub
 
+    ''' <summary>
+    ''' Renames the item's file or folder; its ra.xml entry, the row and raAllItems (which holds
+    ''' the same row) follow the new path.
+    ''' </summary>
     Private Sub RenameItem(ByVal li As ListViewItem)
+
+        Dim oldPath As String = CType(li.Tag, Dictionary(Of String, String))("path")
+        If Not FileIO.FileSystem.FileExists(oldPath) AndAlso Not FileIO.FileSystem.DirectoryExists(oldPath) Then
+            Return
+        End If
+
+        Dim oldName As String = Path.GetFileName(oldPath)
+        Dim newName As String = String.Empty
+        Do
+            ' Cancel returns "", and a change of case alone counts as no change.
+            newName = InputBox(Nosa("rename_res2"), , oldName).Trim
+            If newName.Length < 1 OrElse newName.ToLower = oldName.ToLower Then
+                Return
+            End If
+            If newName.IndexOfAny("\/:*?""<>|".ToCharArray()) < 0 Then
+                Exit Do
+            End If
+            MsgBox(Nosa("invalid_char1"), MsgBoxStyle.Exclamation)
+        Loop
+
+        Dim newPath As String = Path.Combine(Path.GetDirectoryName(oldPath), newName)
+        Try
+            Rename(oldPath, newPath)
+        Catch ex As Exception
+            MsgBox(Nosa("cannot_rename"), MsgBoxStyle.Exclamation)
+            Return
+        End Try
+
+        xeRA = QueryItem(li.Name)
+        xeRA.SetAttribute("path", newPath.ToLower)
+        xdRA.Save(raData)
+
+        li.Name = newPath.ToLower
+        li.Text = newName
+        CType(li.Tag, Dictionary(Of String, String))("path") = newPath
+
     End Sub
 
     Private Sub CopyItems()
