@@ -1,4 +1,6 @@
 Imports System.Xml
+Imports System.Runtime.InteropServices
+Imports BRIROVO.Utility
 
 Module KL_Services
 
@@ -215,5 +217,75 @@ finish:
             ChangeSBRes = True
         End If
     End Function
+
+#Region "Hotkeys"
+
+    ''' <summary>
+    ''' Opens the resource of the tile whose Keys are the key with its modifiers, written as
+    ''' Shortcut_KeyUp writes them (Ctrl before Alt): a web address with OpenRes, anything else
+    ''' with ExecFileFolder. False when no tile has them.
+    ''' </summary>
+    Function LaunchSB(ByVal keyCode As Keys, ByVal modifiers As Keys) As Boolean
+        If Not startPath Like "*Debug" Then On Error Resume Next
+
+        LaunchSB = False
+
+        Dim pressed As String
+        If (modifiers And Keys.Control) = Keys.Control Then
+            pressed = "Ctrl+" & General.ConvertKeyCodeToString(keyCode)
+        ElseIf (modifiers And Keys.Alt) = Keys.Alt Then
+            pressed = "Alt+" & General.ConvertKeyCodeToString(keyCode)
+        Else
+            Exit Function
+        End If
+
+        For Each sb As KL_StartBlock In allSBs
+            If sb.Keys = pressed Then
+                LaunchSB = True
+                If sb.Resource.ToLower Like "http://*" OrElse sb.Resource.ToLower Like "https://*" Then
+                    OpenRes(sb.Resource)
+                Else
+                    TFile.ExecFileFolder(sb.Resource)
+                End If
+
+                Exit Function
+            End If
+        Next
+    End Function
+
+    Private Delegate Function LowLevelKeyboardProc(ByVal nCode As Integer, ByVal wParam As IntPtr, ByVal lParam As IntPtr) As IntPtr
+    Private Declare Auto Function SetWindowsHookEx Lib "user32.dll" (ByVal idHook As Integer, ByVal lpfn As LowLevelKeyboardProc, ByVal hMod As IntPtr, ByVal dwThreadId As Integer) As IntPtr
+    Private Declare Function UnhookWindowsHookEx Lib "user32.dll" (ByVal hhk As IntPtr) As Boolean
+    Private Declare Function CallNextHookEx Lib "user32.dll" (ByVal hhk As IntPtr, ByVal nCode As Integer, ByVal wParam As IntPtr, ByVal lParam As IntPtr) As IntPtr
+
+    ' The delegate is kept so that it is not collected while the system holds the hook.
+    Private _hookProc As LowLevelKeyboardProc, _hook As IntPtr
+
+    ''' <summary>
+    ''' Installs the low-level keyboard hook (WH_KEYBOARD_LL), removing the one before. Where
+    ''' user32 is missing, the call fails and nothing is hooked.
+    ''' </summary>
+    Sub InstallKeyboardHook()
+        If Not startPath Like "*Debug" Then On Error Resume Next
+
+        If _hook <> IntPtr.Zero Then UnhookWindowsHookEx(_hook)
+        _hookProc = AddressOf KeyboardHookProc
+        _hook = SetWindowsHookEx(13, _hookProc, Marshal.GetHINSTANCE(GetType(KL_Services).Module), 0)
+    End Sub
+
+    ''' <summary>
+    ''' A key down (WM_KEYDOWN, or WM_SYSKEYDOWN while Alt is held) that launches a tile goes no
+    ''' further; the first field of the KBDLLHOOKSTRUCT is the virtual-key code.
+    ''' </summary>
+    Private Function KeyboardHookProc(ByVal nCode As Integer, ByVal wParam As IntPtr, ByVal lParam As IntPtr) As IntPtr
+        If Not startPath Like "*Debug" Then On Error Resume Next
+
+        If nCode >= 0 AndAlso (wParam.ToInt32 = &H100 OrElse wParam.ToInt32 = &H104) Then
+            If LaunchSB(CType(Marshal.ReadInt32(lParam), Keys), Control.ModifierKeys) Then Return New IntPtr(1)
+        End If
+        Return CallNextHookEx(_hook, nCode, wParam, lParam)
+    End Function
+
+#End Region
 
 End Module

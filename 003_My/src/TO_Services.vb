@@ -33,6 +33,48 @@ Module TO_Services
     End Sub
 
     ''' <summary>
+    ''' Fills the list from the saved paths ("|"-joined, as to_tfc_his); programs that are gone are
+    ''' left out. The tray menu follows.
+    ''' </summary>
+    Sub LoadSUACList()
+        If Not startPath Like "*Debug" Then On Error Resume Next
+
+        TO_SUAC.tlv.Items.Clear()
+        TO_SUAC.il.Images.Clear()
+        For Each s As String In My.Settings.to_suac.Split("|"c)
+            LoadSUACApp(s)
+        Next
+        LoadSUACMenu()
+    End Sub
+
+    Sub SaveSUACList()
+        If Not startPath Like "*Debug" Then On Error Resume Next
+
+        Dim paths As New List(Of String)
+        For Each lvi As ListViewItem In TO_SUAC.tlv.Items
+            paths.Add(lvi.ToolTipText)
+        Next
+        My.Settings.to_suac = String.Join("|", paths)
+        My.Settings.Save()
+        LoadSUACMenu()
+    End Sub
+
+    ''' <summary>
+    ''' The frame's tray menu gets one item a listed program: its name and icon, and its path in
+    ''' the Tag, which cmsSUAC_ItemClicked runs.
+    ''' </summary>
+    Private Sub LoadSUACMenu()
+        If Not startPath Like "*Debug" Then On Error Resume Next
+
+        P_Frame.cmsSUAC.Items.Clear()
+        For Each lvi As ListViewItem In TO_SUAC.tlv.Items
+            Dim tsi As ToolStripItem = P_Frame.cmsSUAC.Items.Add(lvi.Text)
+            tsi.Tag = lvi.ToolTipText
+            tsi.Image = TO_SUAC.il.Images(lvi.ImageIndex)
+        Next
+    End Sub
+
+    ''' <summary>
     ''' Updates are suspended while all four handler types are loaded, and the list is sorted once
     ''' at the end.
     ''' </summary>
