@@ -1,36 +1,36 @@
 Public Class BO_Renamer
 #Region "Hover"
     Private Sub Buttons_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles lOK.MouseEnter, lCancel.MouseEnter
-        ' When startPath ends in "Debug", errors in this handler are skipped instead of raised;
+        ' Unless startPath ends in "Debug", errors in this handler are skipped instead of raised;
         ' every handler here starts with the same line.
-        If startPath Like "*Debug" Then On Error Resume Next
+        If Not startPath Like "*Debug" Then On Error Resume Next
         CType(sender, Control).BackColor = theme("banner")
     End Sub
     Private Sub Buttons_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles lOK.MouseLeave, lCancel.MouseLeave
-        If startPath Like "*Debug" Then On Error Resume Next
+        If Not startPath Like "*Debug" Then On Error Resume Next
         ' Nothing sets Color.Empty, so the label goes back to its parent's back color.
         CType(sender, Control).BackColor = Nothing
     End Sub
 #End Region
 #Region "Click"
     Private Sub lCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lCancel.Click
-        If startPath Like "*Debug" Then On Error Resume Next
+        If Not startPath Like "*Debug" Then On Error Resume Next
         Me.Close()
     End Sub
     Private Sub lOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lOK.Click
-        If startPath Like "*Debug" Then On Error Resume Next
+        If Not startPath Like "*Debug" Then On Error Resume Next
         ' The OK label passes the click to bOK, which sits off the client area (y 1000 of 288) but
         ' stays the AcceptButton, so Enter and the label share one rename path.
         bOK.PerformClick()
     End Sub
 #End Region
     ''' <summary>
-    ''' Set while Me_Load fills the templates, so loading values into the fields does not rewrite
-    ''' settings.
+    ''' Set until Me_Load has filled the templates, so the designer's and Me_Load's values in the
+    ''' fields do not rewrite settings.
     ''' </summary>
-    Private _loading As Boolean
+    Private _loading As Boolean = True
     Private Sub SettingsChanged(ByVal sender As Object, ByVal e As EventArgs) Handles tbPattern.TextChanged, cbCase.SelectedIndexChanged, nudStart.ValueChanged
-        If startPath Like "*Debug" Then On Error Resume Next
+        If Not startPath Like "*Debug" Then On Error Resume Next
         If _loading Then Exit Sub
         If CType(sender, Control).Name = "tbPattern" Then BOCheckPattern(tbPattern)
 
@@ -54,7 +54,7 @@ Public Class BO_Renamer
         BORenamePreview(tbPattern.Text, CInt(nudStart.Value), GetCaseCodeByIndex(cbCase.SelectedIndex), tlvPreview)
     End Sub
     Private Sub Me_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        If startPath Like "*Debug" Then On Error Resume Next
+        If Not startPath Like "*Debug" Then On Error Resume Next
         LoadLangText()
         _loading = True
         cbTemplates.Items.Clear()
@@ -72,7 +72,7 @@ Public Class BO_Renamer
         SetTheme()
     End Sub
     Private Sub cbTemplates_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbTemplates.SelectedIndexChanged
-        If startPath Like "*Debug" Then On Error Resume Next
+        If Not startPath Like "*Debug" Then On Error Resume Next
         Dim temps() As String = Split(My.Settings.bo_rename_temps, "|"), inf() As String
         For Each itm As String In temps
             inf = itm.Split(CChar(":"))
@@ -187,7 +187,7 @@ Public Class BO_Renamer
         End Select
     End Sub
     Private Sub LoadLangText()
-        If startPath Like "*Debug" Then On Error Resume Next
+        If Not startPath Like "*Debug" Then On Error Resume Next
         Text = Nosa(AccessibleDescription) : LoadControlsText(Me, tt)
         With cbCase.Items
             .Clear()
@@ -224,12 +224,12 @@ Public Class BO_Renamer
 
     End Sub
     Private Sub nudStart_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudStart.LostFocus
-        If startPath Like "*Debug" Then On Error Resume Next
+        If Not startPath Like "*Debug" Then On Error Resume Next
         ' Rewrites the box from Value so the text shown matches the number in use.
         nudStart.Text = nudStart.Value.ToString
     End Sub
     Private Sub SetTheme()
-        If startPath Like "*Debug" Then On Error Resume Next
+        If Not startPath Like "*Debug" Then On Error Resume Next
         BackColor = theme("main") : SetButtonsTheme(Me)
     End Sub
 End Class

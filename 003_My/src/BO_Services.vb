@@ -382,5 +382,6 @@ Module BO_Services
         Else
             MsgBox(Nosa("chg_pro_succ"), MsgBoxStyle.Information)
         End If
+        BOReloadSource()
     End Sub
 End Module
