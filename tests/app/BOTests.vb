@@ -28,15 +28,17 @@ Public Class BOTests
         Next
     End Sub
 
-    ''' <summary>Closes the message box BOOutputResources shows when it is done.</summary>
-    Private Shared Sub CloseNextMessageBox()
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
-                                   If f.Modal Then t.Stop() : f.Close()
-                               Next
-                           End Sub
-        t.Start()
+    ''' <summary>Runs BOOutputResources and closes the message box it shows when it is done.</summary>
+    Private Shared Sub OutputClosingMessageBox()
+        Using t As New Timer With {.Interval = 100}
+            AddHandler t.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+                                       If f.Modal Then t.Stop() : f.Close()
+                                   Next
+                               End Sub
+            t.Start()
+            BOOutputResources()
+        End Using
     End Sub
 
     <Fact>
@@ -52,8 +54,7 @@ Public Class BOTests
         With Global.My.MySettings.Default
             .bo_output_file = Path.Combine(dir, "out.csv")
             .bo_output_mode = "S"
-            CloseNextMessageBox()
-            BOOutputResources()
+            OutputClosingMessageBox()
             Assert.Equal({"""" & f & """", """" & src & """"}, File.ReadAllLines(.bo_output_file))
 
             .bo_output_file = Path.Combine(dir, "out.txt")
@@ -62,8 +63,7 @@ Public Class BOTests
             .bo_output_fields = "NS"
             .bo_output_unit = "K"
             .bo_output_precision = 1
-            CloseNextMessageBox()
-            BOOutputResources()
+            OutputClosingMessageBox()
             Assert.Equal({Nosa("name1") & vbTab & Nosa("size1"), "a.txt" & vbTab & "2.0 KB", "src" & vbTab & "2.0 KB"}, File.ReadAllLines(.bo_output_file))
         End With
         Directory.Delete(dir, True)
