@@ -476,7 +476,8 @@ Module RA_Services
         Next
 
         For Each li As ListViewItem In RAW.tlv.Items.Cast(Of ListViewItem)().ToList()
-            If Not FileIO.FileSystem.FileExists(li.Name) AndAlso Not FileIO.FileSystem.DirectoryExists(li.Name) Then
+            target = CType(li.Tag, Dictionary(Of String, String))("path")
+            If Not FileIO.FileSystem.FileExists(target) AndAlso Not FileIO.FileSystem.DirectoryExists(target) Then
                 RAW.tlv.Items.Remove(li)
             End If
         Next
