@@ -140,15 +140,16 @@ Module AM_Monitor
                 End If
             End If
             If AM_Declarer.excludeRes.Length > 0 Then
-                Dim xeR As New List(Of String)(AM_Declarer.excludeRes.Split("|"))
+                ' Empty entries, which the app saves where Mono has no special folder, are dropped.
+                Dim xeR As New List(Of String)(AM_Declarer.excludeRes.Split("|".ToCharArray, StringSplitOptions.RemoveEmptyEntries))
                 If xeR.Contains(fullPath.ToLower) Then
                     Return False
                 End If
                 For Each exR As String In xeR
-                    ' A trailing backslash is added to each entry, so "c:\temp" excludes
+                    ' A trailing separator is added to each entry, so "c:\temp" excludes
                     ' "c:\temp\x.txt" but not "c:\temp2\x". The exact entry path is handled just
                     ' above.
-                    If fullPath.ToLower Like (IIf(exR.Substring(exR.Length - 1) <> "\", exR & "\", exR).ToString & "*") Then
+                    If fullPath.ToLower Like (IIf(exR.Substring(exR.Length - 1) <> Path.DirectorySeparatorChar, exR & Path.DirectorySeparatorChar, exR).ToString & "*") Then
                         Return False
                     End If
                 Next
@@ -158,6 +159,17 @@ Module AM_Monitor
             Return False
         End If
     End Function
+
+    ''' <summary>
+    ''' Deletes the day logs of the days before the last keepDays days; 0 keeps them all.
+    ''' </summary>
+    Public Sub RemoveOldLogs(ByVal keepDays As Integer)
+        If keepDays < 1 Then Exit Sub
+        For Each dayLog As FileInfo In New DirectoryInfo(AM_Declarer.logPath).GetFiles("*.log", SearchOption.AllDirectories)
+            Dim day As Date
+            If Date.TryParseExact(dayLog.Directory.Name & Path.GetFileNameWithoutExtension(dayLog.Name), "yyyyMMdd", Nothing, Globalization.DateTimeStyles.None, day) AndAlso day <= Today.AddDays(-keepDays) Then dayLog.Delete()
+        Next
+    End Sub
 
     Private Sub WriteMonitorLog(log As String)
         On Error Resume Next

@@ -7,7 +7,7 @@ Module P_Service
     ''' </summary>
     Public Sub SyncData()
         On Error Resume Next
-        While True
+        While (Thread.CurrentThread.ThreadState And ThreadState.AbortRequested) = 0
             Dim xd As New Xml.XmlDocument()
             xd.Load(P_Declarer.cfgPath)
             Dim cLang As String = xd.SelectSingleNode("/configuration/userSettings/My.MySettings/*[@name=""lang""]")("value").InnerText
@@ -17,6 +17,7 @@ Module P_Service
             AM_Declarer.types = xd.SelectSingleNode("/configuration/userSettings/My.MySettings/*[@name=""am_types""]")("value").InnerText.Trim
             AM_Declarer.excludeExt = xd.SelectSingleNode("/configuration/userSettings/My.MySettings/*[@name=""am_exclude_ext""]")("value").InnerText.Trim
             AM_Declarer.enableMonitor = (xd.SelectSingleNode("/configuration/userSettings/My.MySettings/*[@name=""am_enable_monitor""]")("value").InnerText = "True")
+            AM_Monitor.RemoveOldLogs(CInt(xd.SelectSingleNode("/configuration/userSettings/My.MySettings/*[@name=""am_keep_days""]")("value").InnerText))
             SR_Declarer.xdSR = New Xml.XmlDocument()
             SR_Declarer.xdSR.Load(SR_Declarer.srConfigFile)
             xd.Load(P_Declarer.startPath & "\langs\" & cLang & ".xml")

@@ -24,14 +24,15 @@ Public Class Service
 
     Private Sub StartThread()
         On Error Resume Next
-        P_Declarer.startPath = AppDomain.CurrentDomain.BaseDirectory
+        ' The base folder ends in a separator on Windows, but not under mono-service.
+        P_Declarer.startPath = AppDomain.CurrentDomain.BaseDirectory.TrimEnd("\"c, "/"c) & IO.Path.DirectorySeparatorChar
         P_Declarer.dataPath = BRIROVO.Utility.TFile.ReadIni(P_Declarer.startPath & "path.ini", "Path", "data")
         AM_Declarer.logPath = P_Declarer.dataPath & "\am"
         SR_Declarer.srConfigFile = P_Declarer.dataPath & "\sr.xml"
         ' Retries every 60 seconds until the settings folder exists and holds a matching file; the
         ' path is rebuilt from path.ini on each pass.
         Do
-            P_Declarer.cfgPath = BRIROVO.Utility.TFile.ReadIni(AppDomain.CurrentDomain.BaseDirectory & "path.ini", "Path", "settings")
+            P_Declarer.cfgPath = BRIROVO.Utility.TFile.ReadIni(P_Declarer.startPath & "path.ini", "Path", "settings")
             P_Declarer.cfgPath &= "\ZaldaNor_Software_Limited\"
             If FileIO.FileSystem.DirectoryExists(P_Declarer.cfgPath) = False Then
                 Thread.Sleep(60000)
@@ -66,6 +67,10 @@ Public Class Service
         _srNotChanged.Start()
         _srChanged = New Thread(AddressOf SR_Changed.Start)
         _srChanged.Start()
+        ' SyncData reads the monitor's settings on its own thread; the watchers are made once it has.
+        Do While AM_Declarer.resources = "" AndAlso _syncData.IsAlive
+            Thread.Sleep(100)
+        Loop
         AM_Monitor.Start()
     End Sub
 
