@@ -7,6 +7,7 @@ Module P_Service
     ''' </summary>
     Public Sub SyncData()
         On Error Resume Next
+        ' Under Mono, Abort does not end a loop under On Error Resume Next: the loop checks for it.
         While (Thread.CurrentThread.ThreadState And ThreadState.AbortRequested) = 0
             Dim xd As New Xml.XmlDocument()
             xd.Load(P_Declarer.cfgPath)
