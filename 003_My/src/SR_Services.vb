@@ -184,7 +184,7 @@ Module SR_Services
 	Public Sub ManuallySync()
 		WaitPrompt(Nosa("synchronizing"), My.Forms.P_Frame, My.Forms.P_Frame.lProgress)
 		With SRW
-			Dim targetPath As String = .tbTarget.Text.Trim.ToLower
+			Dim targetPath As String = .tbTarget.Text.Trim
 			Dim newFileName As String = String.Empty
 			' Makes sure the target ends in a backslash so that names can be appended.
 			If Not targetPath.Substring(targetPath.Length - 1) = "\" Then targetPath += "\"
@@ -199,7 +199,7 @@ Module SR_Services
 						Dim sourceFile As New FileInfo(sourcePath)
 						'source path and target path are located within the same folder
 						'to avoid infinite loop and rename copied file
-						If targetPath = sourceFile.DirectoryName.ToLower OrElse targetPath = sourceFile.DirectoryName.ToLower & "\" Then
+						If targetPath.ToLower = sourceFile.DirectoryName.ToLower OrElse targetPath.ToLower = sourceFile.DirectoryName.ToLower & "\" Then
 							FileIO.FileSystem.CopyFile(sourcePath, GetNewFileNameWithSN(targetPath, sourceFile.Name), True)
 						ElseIf .rbOverride.Checked OrElse Not FileIO.FileSystem.FileExists(targetPath & sourceFile.Name) Then
 							'override checked or target file doesn't exist, normally copy
@@ -213,7 +213,7 @@ Module SR_Services
 						Dim sourceFolder As New DirectoryInfo(sourcePath)
 						'source path and target path are located within the same folder
 						'to avoid infinite loop and rename copied file
-						If targetPath = sourceFolder.Parent.FullName.ToLower OrElse targetPath = sourceFolder.Parent.FullName.ToLower & "\" Then
+						If targetPath.ToLower = sourceFolder.Parent.FullName.ToLower OrElse targetPath.ToLower = sourceFolder.Parent.FullName.ToLower & "\" Then
 							FileIO.FileSystem.CopyDirectory(sourcePath, GetNewFolderNameWithSN(targetPath, sourceFolder.Name), True)
 						ElseIf .rbOverride.Checked OrElse Not FileIO.FileSystem.DirectoryExists(targetPath & sourceFolder.Name) Then
 							'override checked or target file doesn't exist, normally copy
