@@ -158,9 +158,13 @@ Public Class CLW
             Case "llExport"
                 WaitPrompt(Nosa("outputting"), P_Frame, P_Frame.lProgress) : OutputResources("CL") : AfterPrompt(P_Frame, P_Frame.lProgress)
             Case "llAll", "llNone"
-                ' In the privacy tree the four parents carry their checks to the children.
+                ' Mono raises AfterCheck only when a check changes, so a privacy parent that already
+                ' has the check does not pass it on: its children are set as well.
                 For Each treeNode As TreeNode In tvResult.Nodes
                     treeNode.Checked = (cc.Name = "llAll")
+                    For Each child As TreeNode In treeNode.Nodes
+                        child.Checked = treeNode.Checked
+                    Next
                 Next
             Case "llPro"
                 ' Properties apply only to "FOF:" locations.
@@ -186,13 +190,11 @@ Public Class CLW
                             tvResult.Nodes(i).Checked = (i <= tvResult.Nodes.Count - 6)
                         Next
                     Case rbPrv.Checked
-                        tvResult.Nodes("prv.wma").Checked = True
-                        ' Unchecking the parent clears all its rows; the four children then recheck
-                        ' only their own rows.
-                        For Each b As String In {"prv.gc", "prv.me", "prv.mf"}
-                            tvResult.Nodes(b).Checked = False
-                            For Each treeNode As TreeNode In tvResult.Nodes(b).Nodes
-                                If General.InStrings(treeNode.Name, {b & ".bh", b & ".dh", b & ".c", b & ".cdf"}) Then treeNode.Checked = True
+                        ' prv.wma with all its children, and bh, dh, c and cdf of each browser.
+                        For Each p As TreeNode In tvResult.Nodes
+                            p.Checked = (p.Name = "prv.wma")
+                            For Each treeNode As TreeNode In p.Nodes
+                                treeNode.Checked = p.Checked OrElse General.InStrings(treeNode.Name, {p.Name & ".bh", p.Name & ".dh", p.Name & ".c", p.Name & ".cdf"})
                             Next
                         Next
                 End Select
