@@ -2538,7 +2538,7 @@ Cont:               _counter += 1
             backup.Append(text.Substring(text.IndexOf(vbLf) + 1))
         Next
         IO.File.Delete(chunk)
-        IO.File.WriteAllText(clRegRestore & "\" & Format(Now, "yyyyMMdd_HHmmss") & ".reg", backup.ToString, System.Text.Encoding.Unicode)
+        If backup.ToString.Contains("[") Then IO.File.WriteAllText(clRegRestore & "\" & Format(Now, "yyyyMMdd_HHmmss") & ".reg", backup.ToString, System.Text.Encoding.Unicode)
     End Sub
 
     ''' <summary>
