@@ -139,6 +139,8 @@ Partial Public Class P_Frame
     End Sub
     Private Sub Me_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         If Not P_Declarer.startPath Like "*Debug" Then On Error Resume Next
+        ' Mono raises Shown again inside the Show below; that inner call does nothing.
+        If _showing Then Exit Sub
         ' Going Minimized then Normal before showing again makes the window come back in the
         ' normal state, whatever state it was shown in.
         If My.Settings.start_pos = "N" Then
