@@ -59,149 +59,68 @@ Partial Public Class P_Frame
     End Sub
 
     ''' <summary>
-    ''' F1 opens the help; the other keys go to the open module window, which is the one whose Text
-    ''' is "C".
+    ''' F1 opens the help. Each other key lists, per module window, the button or menu item it
+    ''' clicks there; only the open window, the one whose Text is "C", takes it.
     ''' </summary>
     Private Sub Me_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyUp
         If Not startPath Like "*Debug" Then On Error Resume Next
-        If e.KeyCode = Keys.F1 Then
-            cmsHelp_ItemClicked(tsmiHelp, New ToolStripItemClickedEventArgs(tsmiHelp))
-        ElseIf e.KeyCode = Keys.F7 Then
-            If FSW.Text = "C" Then
-                FSW.bOpt.PerformClick()
-            ElseIf AMW.Text = "C" Then
-                AMW.bOpt.PerformClick()
-            End If
-        ElseIf e.KeyCode = Keys.F2 Then
-            If FSW.Text = "C" Then
-                FSW.bRename.PerformClick()
-            ElseIf BOW.Text = "C" Then
-                BOW.bRename.PerformClick()
-            ElseIf RAW.Text = "C" Then
-                RAW.bRename.PerformClick()
-            End If
-        ElseIf e.KeyCode = Keys.F3 Then
-            If AMW.Text = "C" Then
-                AMW.bFind.PerformClick()
-            ElseIf BOW.Text = "C" Then
-                BOW.bFind.PerformClick()
-            End If
-        ElseIf e.KeyCode = Keys.F4 Then
-            If FSW.Text = "C" Then
-                FSW.bPath.PerformClick()
-            ElseIf AMW.Text = "C" Then
-                AMW.bPath.PerformClick()
-            ElseIf RAW.Text = "C" Then
-                RAToolbarClicked("Path")
-            ElseIf BOW.Text = "C" Then
-                BOW.bPath.PerformClick()
-            End If
-        ElseIf e.Alt AndAlso e.KeyCode = Keys.Return Then
-            If FSW.Text = "C" Then
-                FSW.bProp.PerformClick()
-            ElseIf RAW.Text = "C" Then
-                RAToolbarClicked("Pro")
-            ElseIf BOW.Text = "C" Then
-                BOW.bPro.PerformClick()
-            End If
-        ElseIf e.Alt AndAlso e.KeyCode = Keys.Up Then
-            If BOW.Text = "C" Then BOW.bUp.PerformClick()
-        ElseIf e.Shift AndAlso e.KeyCode = Keys.Delete Then
-            If FSW.Text = "C" Then
-                FSW.bDel.PerformClick()
-            ElseIf BOW.Text = "C" Then
-                BOW.bDel.PerformClick()
-            End If
-        ElseIf e.KeyCode = Keys.Delete Then
-            If FSW.Text = "C" Then
-                FSW.bRB.PerformClick()
-            ElseIf BOW.Text = "C" Then
-                BOW.bRB.PerformClick()
-            End If
-        ElseIf e.Control AndAlso e.KeyCode = Keys.A Then
-            If BOW.Text = "C" Then BOW.bAll.PerformClick()
-        ElseIf e.Control AndAlso e.KeyCode = Keys.I Then
-            If BOW.Text = "C" Then BOW.bInvert.PerformClick()
-        ElseIf e.Control AndAlso e.KeyCode = Keys.C Then
-            If FSW.Text = "C" Then
-                FSW.bCopy.PerformClick()
-            ElseIf BOW.Text = "C" Then
-                BOW.bCopy.PerformClick()
-            ElseIf RAW.Text = "C" Then
-                RAW.bCopy.PerformClick()
-            End If
-        ElseIf e.Control AndAlso e.KeyCode = Keys.M Then
-            If FSW.Text = "C" Then
-                FSW.bMove.PerformClick()
-            ElseIf BOW.Text = "C" Then
-                BOW.bMove.PerformClick()
-            ElseIf RAW.Text = "C" Then
-                RAW.bMove.PerformClick()
-            End If
-        ElseIf e.Control AndAlso e.KeyCode = Keys.O Then
-            If BOW.Text = "C" Then BOW.bOutput.PerformClick()
-        ElseIf e.KeyCode = Keys.F5 Then
-            If FSW.Text = "C" Then
-                FSW.tsmiReloadSel.PerformClick()
-            ElseIf D2FW.Text = "C" Then
-                D2FW.bFind.PerformClick()
-            ElseIf AMW.Text = "C" Then
-                AMW.bRef.PerformClick()
-            ElseIf CLW.Text = "C" Then
-                CLW.bScan.PerformClick()
-            ElseIf OPW.Text = "C" Then
-                OPW.bAnalyse.PerformClick()
-            End If
-        ElseIf e.KeyCode = Keys.F8 Then
-            If FSW.Text = "C" Then FSW.tsmiReloadAll.PerformClick()
-        ElseIf e.Control AndAlso e.KeyCode = Keys.R Then
-            If D2FW.Text = "C" Then
-                D2FW.bReset.PerformClick()
-            ElseIf BOW.Text = "C" Then
-                BOW.bRemove.PerformClick()
-            ElseIf RAW.Text = "C" Then
-                RAW.bReset.PerformClick()
-            End If
-        ElseIf e.Control AndAlso e.KeyCode = Keys.L Then
-            If RAW.Text = "C" Then
-                RAToolbarClicked("Location")
-            ElseIf BOW.Text = "C" Then
-                BOW.bClear.PerformClick()
-            End If
-        ElseIf e.Control AndAlso e.KeyCode = Keys.D AndAlso FSW.Text = "C" Then
-            With FSW.lbRight
-                ' Item 0 is the prompt and is never removed.
-                .SetSelected(0, False)
-                If .SelectedItems.Count > 0 Then
-                    If MsgBox(Nosa("remove_right"), MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question) <> MsgBoxResult.Yes Then Exit Sub
-                End If
-                Dim itemSize As Long, itemPath As String
-                ' Walks backwards so RemoveAt does not shift the items still to be visited. The Tag
-                ' "fileCount|fileBytes|folderCount|folderBytes" loses each removed item.
-                For i As Integer = .Items.Count - 1 To 1 Step -1
-                    If .GetSelected(i) Then
-                        itemPath = FSGetResFullPath(.Items(i).ToString).Trim
-                        If .Items(i).ToString Like "*0" & Nosa("byte") Then
-                            itemSize = 0
-                        ElseIf FileIO.FileSystem.FileExists(itemPath) Then
-                            itemSize = CLng(New IWshRuntimeLibrary.FileSystemObject().GetFile(itemPath).Size)
-                        Else
-                            itemSize = CLng(New IWshRuntimeLibrary.FileSystemObject().GetFolder(itemPath).Size)
-                        End If
-                        If .Tag IsNot Nothing AndAlso .Tag.ToString.Trim.Length > 0 Then
-                            Dim tagParts() As String = .Tag.ToString.Split("|"c)
-                            If FileIO.FileSystem.FileExists(itemPath) Then
-                                .Tag = (CInt(tagParts(0)) - 1).ToString & "|" & (CLng(tagParts(1)) - itemSize).ToString & "|" & tagParts(2) & "|" & tagParts(3)
-                            Else
-                                .Tag = tagParts(0) & "|" & tagParts(1) & "|" & (CInt(tagParts(2)) - 1).ToString & "|" & (CLng(tagParts(3)) - itemSize).ToString
-                            End If
-                        End If
-                        .Items.RemoveAt(i)
+        Dim targets As Object(,) = New Object(-1, -1) {}
+        Select Case True
+            Case e.KeyCode = Keys.F1 : cmsHelp_ItemClicked(tsmiHelp, New ToolStripItemClickedEventArgs(tsmiHelp))
+            Case e.KeyCode = Keys.F7 : targets = {{FSW, FSW.bOpt}, {AMW, AMW.bOpt}}
+            Case e.KeyCode = Keys.F2 : targets = {{FSW, FSW.bRename}, {BOW, BOW.bRename}, {RAW, RAW.bRename}}
+            Case e.KeyCode = Keys.F3 : targets = {{AMW, AMW.bFind}, {BOW, BOW.bFind}}
+            Case e.KeyCode = Keys.F4 : targets = {{FSW, FSW.bPath}, {AMW, AMW.bPath}, {RAW, RAW.bPath}, {BOW, BOW.bPath}}
+            Case e.Alt AndAlso e.KeyCode = Keys.Return : targets = {{FSW, FSW.bProp}, {RAW, RAW.bPro}, {BOW, BOW.bPro}}
+            Case e.Alt AndAlso e.KeyCode = Keys.Up : targets = {{BOW, BOW.bUp}}
+            Case e.Shift AndAlso e.KeyCode = Keys.Delete : targets = {{FSW, FSW.bDel}, {BOW, BOW.bDel}}
+            Case e.KeyCode = Keys.Delete : targets = {{FSW, FSW.bRB}, {BOW, BOW.bRB}}
+            Case e.Control AndAlso e.KeyCode = Keys.A : targets = {{BOW, BOW.bAll}}
+            Case e.Control AndAlso e.KeyCode = Keys.I : targets = {{BOW, BOW.bInvert}}
+            Case e.Control AndAlso e.KeyCode = Keys.C : targets = {{FSW, FSW.bCopy}, {BOW, BOW.bCopy}, {RAW, RAW.bCopy}}
+            Case e.Control AndAlso e.KeyCode = Keys.M : targets = {{FSW, FSW.bMove}, {BOW, BOW.bMove}, {RAW, RAW.bMove}}
+            Case e.Control AndAlso e.KeyCode = Keys.O : targets = {{BOW, BOW.bOutput}}
+            Case e.KeyCode = Keys.F5 : targets = {{FSW, FSW.tsmiReloadSel}, {D2FW, D2FW.bFind}, {AMW, AMW.bRef}, {CLW, CLW.bScan}, {OPW, OPW.bAnalyse}}
+            Case e.KeyCode = Keys.F8 : targets = {{FSW, FSW.tsmiReloadAll}}
+            Case e.Control AndAlso e.KeyCode = Keys.R : targets = {{D2FW, D2FW.bReset}, {BOW, BOW.bRemove}, {RAW, RAW.bReset}}
+            Case e.Control AndAlso e.KeyCode = Keys.L : targets = {{RAW, RAW.bLoc}, {BOW, BOW.bClear}}
+            Case e.Control AndAlso e.KeyCode = Keys.D AndAlso FSW.Text = "C"
+                With FSW.lbRight
+                    ' Item 0 is the prompt and is never removed.
+                    .SetSelected(0, False)
+                    If .SelectedItems.Count > 0 Then
+                        If MsgBox(Nosa("remove_right"), MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question) <> MsgBoxResult.Yes Then Exit Sub
                     End If
-                Next
-            End With
-            FSUpdateCheckedSum()
-        End If
+                    Dim itemSize As Long, itemPath As String
+                    ' Walks backwards so RemoveAt does not shift the items still to be visited.
+                    ' The Tag "fileCount|fileBytes|folderCount|folderBytes" loses each removed item.
+                    For i As Integer = .Items.Count - 1 To 1 Step -1
+                        If .GetSelected(i) Then
+                            itemPath = FSGetResFullPath(.Items(i).ToString).Trim
+                            If .Items(i).ToString Like "*0" & Nosa("byte") Then
+                                itemSize = 0
+                            ElseIf FileIO.FileSystem.FileExists(itemPath) Then
+                                itemSize = CLng(New IWshRuntimeLibrary.FileSystemObject().GetFile(itemPath).Size)
+                            Else
+                                itemSize = CLng(New IWshRuntimeLibrary.FileSystemObject().GetFolder(itemPath).Size)
+                            End If
+                            If .Tag IsNot Nothing AndAlso .Tag.ToString.Trim.Length > 0 Then
+                                Dim tagParts() As String = .Tag.ToString.Split("|"c)
+                                If FileIO.FileSystem.FileExists(itemPath) Then
+                                    .Tag = (CInt(tagParts(0)) - 1).ToString & "|" & (CLng(tagParts(1)) - itemSize).ToString & "|" & tagParts(2) & "|" & tagParts(3)
+                                Else
+                                    .Tag = tagParts(0) & "|" & tagParts(1) & "|" & (CInt(tagParts(2)) - 1).ToString & "|" & (CLng(tagParts(3)) - itemSize).ToString
+                                End If
+                            End If
+                            .Items.RemoveAt(i)
+                        End If
+                    Next
+                End With
+                FSUpdateCheckedSum()
+        End Select
+        For i As Integer = 0 To targets.GetUpperBound(0)
+            If targets(i, 0).Text = "C" Then targets(i, 1).PerformClick() : Exit For
+        Next
     End Sub
 
     Private Sub Buttons_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles lLang.MouseEnter, lFB.MouseEnter, lTwitter.MouseEnter, lYTB.MouseEnter, lMenu.MouseEnter, lThemes.MouseEnter
