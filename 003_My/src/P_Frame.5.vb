@@ -1,5 +1,3 @@
-Imports BRIROVO.Utility
-
 Partial Public Class P_Frame
     Inherits Form
 
