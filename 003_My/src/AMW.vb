@@ -299,7 +299,7 @@ AllClear:
 					Dim sR As String = tlv.SelectedItems(0).SubItems(2).Text
 
 					If Nosa("renamed1") = tlv.SelectedItems(0).SubItems(1).Text Then _
-						sR = sR.Substring(0, sR.LastIndexOf("\") + 1) & tlv.SelectedItems(0).SubItems(3).Text
+						sR = sR.Substring(0, sR.LastIndexOf(Path.DirectorySeparatorChar) + 1) & tlv.SelectedItems(0).SubItems(3).Text
 
 					Clipboard.Clear()
 					Clipboard.SetText(sR)

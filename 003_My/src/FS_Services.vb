@@ -129,7 +129,7 @@ Lbl:        FSUpdateCheckedSum()
                 fp = FSGetResFullPath(item.ToString).Trim
                 ' The target must not lie inside a selected folder. The match ignores case and
                 ' uses Like, so "[", "#" and "?" in a path act as pattern characters.
-                If FBD.SelectedPath.ToLower Like fp.ToLower & "\*" Then
+                If FBD.SelectedPath.ToLower Like fp.ToLower & IO.Path.DirectorySeparatorChar & "*" Then
                     MsgBox(P_Services.Nosa("cannot_copy") & vbNewLine & fp & " -> " & FBD.SelectedPath, MsgBoxStyle.Exclamation)
                     Exit Sub
                 End If
@@ -195,7 +195,7 @@ Lbl:        FSUpdateCheckedSum()
             For Each item As Object In .lbRight.Items
                 If item.ToString = P_Services.Nosa("fs_right_prompt") Then Continue For
                 fp = FSGetResFullPath(item.ToString).Trim
-                If FBD.SelectedPath.ToLower Like fp.ToLower & "\*" Then
+                If FBD.SelectedPath.ToLower Like fp.ToLower & IO.Path.DirectorySeparatorChar & "*" Then
                     MsgBox(P_Services.Nosa("cannot_move") & vbNewLine & fp & " -> " & FBD.SelectedPath, MsgBoxStyle.Exclamation)
                     GoTo Lbl
                 End If
@@ -275,7 +275,7 @@ Lbl:        FSUpdateCheckedSum()
                     old_name = di.Name
                     path = di.Parent.FullName
                 End If
-                If Right(path, 1) <> "\" Then path += "\"
+                If Right(path, 1) <> IO.Path.DirectorySeparatorChar Then path += IO.Path.DirectorySeparatorChar
                 Do
                     ' InputBox returns an empty string on Cancel, which leaves the sub through the
                     ' length test.

@@ -270,7 +270,7 @@ Public Class P_ResourcesSelector
                         ' The pattern for a drive root is "c:\*" because the root already ends in
                         ' "\"; for other folders it is "c:\data\*", so "c:\database" is never
                         ' treated as inside "c:\data".
-                        If lbSelected.Items(i).ToString.ToLower Like res.ToLower & IIf(res.Length = 3, "*", "\*").ToString Then
+                        If lbSelected.Items(i).ToString.ToLower Like res.ToLower & IIf(res.Length = 3, "*", DirectorySeparatorChar & "*").ToString Then
                             lbSelected.Items.RemoveAt(i)
                         End If
                     Next
@@ -278,7 +278,7 @@ Public Class P_ResourcesSelector
                     ' After dropping entries inside the new folder, a new folder inside an
                     ' existing entry is refused and unchecked.
                     For i = lbSelected.Items.Count - 1 To 0 Step -1
-                        If res.ToLower Like lbSelected.Items(i).ToString.ToLower & IIf(lbSelected.Items(i).ToString.Length = 3, "*", "\*").ToString Then
+                        If res.ToLower Like lbSelected.Items(i).ToString.ToLower & IIf(lbSelected.Items(i).ToString.Length = 3, "*", DirectorySeparatorChar & "*").ToString Then
                             tn.Checked = False
                             MsgBox(Nosa(IIf(Tag.ToString() = "D2F", "sel_again", "sel_again_res").ToString), vbInformation)
                             Exit Sub
@@ -300,7 +300,7 @@ Public Class P_ResourcesSelector
             If FileIO.FileSystem.FileExists(res) Then
                 If (My.Settings.subfolders = True AndAlso Tag.ToString() = "D2F") OrElse Tag.ToString() <> "D2F" Then
                     For i = lbSelected.Items.Count - 1 To 0 Step -1
-                        If res.ToLower Like lbSelected.Items(i).ToString.ToLower & IIf(lbSelected.Items(i).ToString.Length = 3, "*", "\*").ToString Then
+                        If res.ToLower Like lbSelected.Items(i).ToString.ToLower & IIf(lbSelected.Items(i).ToString.Length = 3, "*", DirectorySeparatorChar & "*").ToString Then
                             tn.Checked = False
                             MsgBox(Nosa(IIf(Tag.ToString() = "D2F", "sel_again", "sel_again_res").ToString), vbInformation)
                             Exit Sub

@@ -41,9 +41,9 @@ Module SR_Services
 				Dim targetSubPath As String = String.Empty
 				For Each ele As Object In .lbSource.Items
 					targetSubPath = ele.ToString.ToLower
-					' The trailing backslash stops a source like C:\data from matching a target
+					' The trailing separator stops a source like C:\data from matching a target
 					' like C:\database.
-					If Not targetSubPath.Substring(targetSubPath.Length - 1) = "\" Then targetSubPath += "\"
+					If Not targetSubPath.Substring(targetSubPath.Length - 1) = Path.DirectorySeparatorChar Then targetSubPath += Path.DirectorySeparatorChar
 					' A target inside a source would be copied into itself.
 					If .tbTarget.Text.Trim.ToLower Like targetSubPath & "*" Then
 						MsgBox(Nosa("target_sub") & vbCrLf & targetSubPath, MsgBoxStyle.Information) : Exit Function
