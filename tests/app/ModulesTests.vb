@@ -1,0 +1,93 @@
+Imports System.IO
+Imports System.Windows.Forms
+Imports Xunit
+
+Public Class ModulesTests
+    ''' <summary>A new folder holding the given sub-folders.</summary>
+    Private Shared Function Folders(ParamArray subs() As String) As String
+        Dim root As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        For Each s As String In subs
+            Directory.CreateDirectory(Path.Combine(root, s))
+        Next
+        Return root
+    End Function
+
+    ''' <summary>Closes each message box shown while it runs.</summary>
+    Private Shared Function CloseMessages() As Timer
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each d As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
+                                   d.DialogResult = DialogResult.OK
+                               Next
+                           End Sub
+        t.Start()
+        Return t
+    End Function
+
+    <Fact>
+    Public Sub SizesTickingAFolderTakesTheTickedItemsInsideItOffTheList()
+        Dim a As String = Folders("b")
+        Using w As New FSW
+            w.lbRight.Items.Add("prompt")
+            Dim nodeA As TreeNode = w.tv.Nodes.Add("drive").Nodes.Add(a, "a")
+            nodeA.Tag = 0L
+            Dim nodeB As TreeNode = nodeA.Nodes.Add(Path.Combine(a, "b"), "b")
+            nodeB.Tag = 0L
+            nodeB.Checked = True
+            nodeA.Checked = True
+            Assert.Equal(2, w.lbRight.Items.Count)
+            Assert.Equal(a, FSGetResFullPath(w.lbRight.Items(1).ToString))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SelectorTickingAFolderTakesTheResourcesInsideItOffTheList()
+        Dim a As String = Folders("b")
+        Using s As New P_ResourcesSelector With {.Tag = "SR"}
+            Dim nodeA As TreeNode = s.tv.Nodes.Add(a, "a")
+            nodeA.Nodes.Add(Path.Combine(a, "b"), "b").Checked = True
+            nodeA.Checked = True
+            Assert.Equal({a}, s.lbSelected.Items.Cast(Of String)())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ActivityCopyPathOfARenamedRowGivesTheNewPath()
+        Using w As New AMW
+            w.Show()
+            Dim row As ListViewItem = w.tlv.Items.Add("time")
+            row.SubItems.Add(Nosa("renamed1"))
+            row.SubItems.AddRange({Path.Combine("dir", "old.txt"), "new.txt"})
+            row.Selected = True
+            Using CloseMessages()
+                w.tsmiPath.PerformClick()
+            End Using
+            Assert.Equal(Path.Combine("dir", "new.txt"), Clipboard.GetText())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SyncRefusesATargetInsideASource()
+        Dim root As String = Folders(Path.Combine("src", "in"), "out")
+        With Global.My.MyProject.Forms.SRW
+            .cbSettings.Items.Add("t")
+            .lbSource.Items.Add(Path.Combine(root, "src"))
+            .tbTarget.Text = Path.Combine(root, "src", "in")
+            Using CloseMessages()
+                Assert.False(SRCheckSettings())
+            End Using
+            .tbTarget.Text = Path.Combine(root, "out")
+            Assert.True(SRCheckSettings())
+        End With
+    End Sub
+
+    <Fact>
+    Public Sub AddTimeAddsTheDailyTimeToTheSyncSetting()
+        Global.My.MyProject.Forms.SRW.lbTimes.Items.Clear()
+        Using d As New SR_AddTime
+            d.Show()
+            d.bAdd.PerformClick()
+            Assert.Equal({Format(d.dtpD.Value, "HH:mm") & " (" & Nosa("daily2") & ")"}, Global.My.MyProject.Forms.SRW.lbTimes.Items.Cast(Of String)())
+        End Using
+    End Sub
+End Class
