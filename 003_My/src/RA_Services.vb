@@ -203,9 +203,10 @@ Module RA_Services
 
     Public Function QueryItem(ByVal path As String) As XmlElement
         Try
-            ' Stored paths are lowercase, so callers must pass the path lowercased or nothing
-            ' matches. Returns Nothing when no node matches, and also after the error message box.
-            Return xdRA.SelectSingleNode("/RA_DATA/*[@path = """ & path & """]")
+            ' Paths match whatever their case, as on Windows: translate lowers the stored path's
+            ' letters that stand in the given path. Returns Nothing when no node matches, and also
+            ' after the error message box.
+            Return xdRA.SelectSingleNode("/RA_DATA/*[translate(@path, """ & path.ToUpper & """, """ & path.ToLower & """) = """ & path.ToLower & """]")
         Catch ex As Exception
             MsgBox(Nosa("inter_err") & ex.Message & vbNewLine & Nosa("check_data") & raData & ".", MsgBoxStyle.Exclamation)
         End Try
@@ -287,8 +288,6 @@ Module RA_Services
                             ' Counts restart at 1, the same value a new entry receives, and not at
                             ' 0.
                             li.SubItems("times").Text = "1"
-                            ' The Tag keeps the original casing, so the path is lowered to match
-                            ' the stored attribute.
                             xeRA = QueryItem(CType(li.Tag, Dictionary(Of String, String))("path").ToLower)
                             xeRA.SetAttribute("times", "1")
                             xdRA.Save(raData)
@@ -520,10 +519,10 @@ Module RA_Services
         End Try
 
         xeRA = QueryItem(li.Name)
-        xeRA.SetAttribute("path", newPath.ToLower)
+        xeRA.SetAttribute("path", newPath)
         xdRA.Save(raData)
 
-        li.Name = newPath.ToLower
+        li.Name = newPath
         li.Text = newName
         CType(li.Tag, Dictionary(Of String, String))("path") = newPath
 
@@ -630,7 +629,7 @@ Module RA_Services
                         raAllItems.Remove(li)
                         .tlv.Items.Remove(li)
 
-                    ElseIf li.Name Like "*.exe" Then
+                    ElseIf li.Name.ToLower Like "*.exe" Then
                         ' For .exe entries the shortcut value names a value under the MuiCache
                         ' key, and that value is deleted.
                         Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Classes\Local Settings\Software\Microsoft\Windows\Shell\MuiCache", True).DeleteValue(raInfo("shortcut"))
@@ -685,7 +684,7 @@ Module RA_Services
                 xeRA = xdRA.Item("RA_DATA").Item("I1")
             End If
 
-            xeRA.SetAttribute("path", targetPath.ToLower)
+            xeRA.SetAttribute("path", targetPath)
             xeRA.SetAttribute("times", "1")
             xeRA.SetAttribute("hidden", "N")
             xeRA.SetAttribute("added", IIf(added, "Y", "N").ToString)
@@ -740,7 +739,7 @@ Module RA_Services
                 li.SubItems("path").Text = rFile.ParentFolder.Path
                 li.SubItems("times").Text = xeRA.GetAttribute("times")
                 li.SubItems("type").Text = rFile.Type
-                li.Name = targetPath.ToLower
+                li.Name = targetPath
                 li.Tag = New Dictionary(Of String, String)
                 CType(li.Tag, Dictionary(Of String, String)).Add("path", targetPath)
                 ' Manually added items store their node name, such as "I42", in place of a
@@ -774,7 +773,7 @@ Module RA_Services
                 li.SubItems("size").Tag = rFolder.Size.ToString.Insert(0, "BYNUM")
                 li.SubItems("times").Text = xeRA.GetAttribute("times")
                 li.SubItems("type").Text = rFolder.Type
-                li.Name = targetPath.ToLower
+                li.Name = targetPath
                 li.Tag = New Dictionary(Of String, String)
                 CType(li.Tag, Dictionary(Of String, String)).Add("path", targetPath)
                 CType(li.Tag, Dictionary(Of String, String)).Add("shortcut", IIf(added, xeRA.Name, shortcutPath).ToString)

@@ -70,14 +70,14 @@ Public Class OPRATests
 
     <Fact>
     Public Sub LoadListsRecentAndAddedItemsAndRenameFollowsTheItem()
-        ' RA keys items by their lower-cased paths, so the items' paths are lower case.
-        Dim dir As String = Path.Combine(Path.GetTempPath(), "ra-" & Guid.NewGuid.ToString("N"))
+        ' Paths with capitals: the file system here tells case apart.
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "RA-" & Guid.NewGuid.ToString("N"))
         Dim recent As String = Path.Combine(dir, "Microsoft", "Windows", "Recent")
         Directory.CreateDirectory(recent)
-        Dim doc As String = Path.Combine(dir, "doc.txt"), added As String = Path.Combine(dir, "added.txt")
+        Dim doc As String = Path.Combine(dir, "Doc.txt"), added As String = Path.Combine(dir, "Added.txt")
         File.WriteAllText(doc, "d")
         File.WriteAllText(added, "a")
-        WriteShortcut(Path.Combine(recent, "doc.txt.lnk"), doc)
+        WriteShortcut(Path.Combine(recent, "Doc.txt.lnk"), doc)
         WriteShortcut(Path.Combine(recent, "gone.txt.lnk"), Path.Combine(dir, "gone.txt"))
         raData = Path.Combine(dir, "ra.xml")
         xdRA.LoadXml("<RA_DATA><I1 path=""" & added & """ times=""3"" hidden=""N"" added=""Y"" /></RA_DATA>")
@@ -90,21 +90,23 @@ Public Class OPRATests
         raw.tlv.Items.Clear()
         RALoadToList()
         Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", oldConfig)
-        Assert.Equal({"added.txt", "doc.txt"}, raw.tlv.Items.Cast(Of ListViewItem).Select(Function(r) r.Text).OrderBy(Function(s) s))
+        Assert.Equal({"Added.txt", "Doc.txt"}, raw.tlv.Items.Cast(Of ListViewItem).Select(Function(r) r.Text).OrderBy(Function(s) s))
         Assert.Equal(2, raAllItems.Count)
         Dim row As ListViewItem = raw.tlv.Items(doc)
         Assert.Equal({"1", "3"}, {row.SubItems("times").Text, raw.tlv.Items(added).SubItems("times").Text})
 
         ' A name with a character that can't stand in a file name is asked again.
         row.Selected = True
-        Using Answer(New Queue(Of String)({"a:b.txt", "new.txt"}), "OK")
+        Using Answer(New Queue(Of String)({"a:b.txt", "New.txt"}), "OK")
             RAToolbarClicked("Rename")
         End Using
-        Dim renamed As String = Path.Combine(dir, "new.txt")
+        Dim renamed As String = Path.Combine(dir, "New.txt")
         Assert.True(File.Exists(renamed))
         Assert.False(File.Exists(doc))
-        Assert.Equal({"new.txt", renamed}, {row.Text, row.Name})
+        Assert.Equal({"New.txt", renamed}, {row.Text, row.Name})
         Assert.Contains(row, raAllItems)
+        ' The exit's clean-up keeps the entries whose files exist.
+        RACleanData()
         Assert.Equal("1", QueryItem(renamed).GetAttribute("times"))
         Assert.DoesNotContain(doc, File.ReadAllText(raData))
         Directory.Delete(dir, True)
