@@ -193,6 +193,9 @@ finish:
     Private Sub Add_MouseLeave(ByVal sender As Object, ByVal e As EventArgs)
         If Not startPath Like "*Debug" Then On Error Resume Next
         With DirectCast(sender, PictureBox)
+            ' Mono makes a new window when the border changes, and raises Leave with the pointer
+            ' still over it; that Leave is ignored, or Enter and Leave would follow each other forever.
+            If .ClientRectangle.Contains(.PointToClient(Cursor.Position)) Then Exit Sub
             .BorderStyle = BorderStyle.None
             .BackColor = Color.White
         End With

@@ -223,9 +223,11 @@ Public Class KL_StartBlock
 #Region "Form Events"
     Private Sub Blocks_MouseEnter(sender As Object, e As EventArgs)
         If Not startPath Like "*Debug" Then On Error Resume Next
-        ' Every tile is cleared first, because a tile can miss its own MouseLeave when the pointer
+        ' Every other tile is cleared first, because a tile can miss its own MouseLeave when the pointer
         ' moves off one of its children.
         For Each kli In allSBs
+            ' A change of border makes a new window on Mono, which raises Enter again.
+            If kli Is Me Then Continue For
             kli.Block.BorderStyle = BorderStyle.None
             kli.Block.BackColor = Color.White
         Next
@@ -235,6 +237,9 @@ Public Class KL_StartBlock
 
     Private Sub Blocks_MouseLeave(sender As Object, e As EventArgs)
         If Not startPath Like "*Debug" Then On Error Resume Next
+        ' A Leave with the pointer still over the tile (onto a child, or raised by Mono when the
+        ' border change makes a new window) keeps the highlight.
+        If Block.ClientRectangle.Contains(Block.PointToClient(Cursor.Position)) Then Exit Sub
         Block.BorderStyle = BorderStyle.None
         Block.BackColor = Color.White
     End Sub
