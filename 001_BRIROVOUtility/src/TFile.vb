@@ -40,9 +40,19 @@ Public Class TFile
     End Function
 
     ''' <summary>
-    ''' Opens a file, folder or URL with the shell.
+    ''' Opens a file, folder or URL with the shell. Mono's shell start opens nothing on Unix: there a
+    ''' program is run itself, and what doesn't run goes to the desktop's opener, xdg-open.
     ''' </summary>
     Public Shared Sub ExecFileFolder(ByVal path As String)
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            If Not path.Contains("://") Then path = path.Replace("\", "/")
+            Try
+                Process.Start(New ProcessStartInfo(path) With {.UseShellExecute = False})
+            Catch ex As Exception
+                Process.Start(New ProcessStartInfo("xdg-open", """" & path & """") With {.UseShellExecute = False})
+            End Try
+            Return
+        End If
         Dim psi As New ProcessStartInfo(path)
         psi.UseShellExecute = True
         Process.Start(psi)
