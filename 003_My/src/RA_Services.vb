@@ -203,9 +203,9 @@ Module RA_Services
 
     Public Function QueryItem(ByVal path As String) As XmlElement
         Try
-            ' Paths match whatever their case, as on Windows: translate lowers the stored path's
-            ' letters that stand in the given path. Returns Nothing when no node matches, and also
-            ' after the error message box.
+            ' Paths match whatever their case, as on Windows: translate turns each capital of the
+            ' given path's letters in the stored path into its small letter, in any alphabet.
+            ' Returns Nothing when no node matches, and also after the error message box.
             Return xdRA.SelectSingleNode("/RA_DATA/*[translate(@path, """ & path.ToUpper & """, """ & path.ToLower & """) = """ & path.ToLower & """]")
         Catch ex As Exception
             MsgBox(Nosa("inter_err") & ex.Message & vbNewLine & Nosa("check_data") & raData & ".", MsgBoxStyle.Exclamation)
