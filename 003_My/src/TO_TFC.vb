@@ -16,6 +16,9 @@ Public Class TO_TFC
 
         SetTheme()
 
+        ' Mono scales the controls after the form's own Resize, which leaves them wider than the form.
+        Me_Resize(Me, EventArgs.Empty)
+
     End Sub
 
     Private Sub LoadHistory()
@@ -101,13 +104,9 @@ Public Class TO_TFC
             ' The whole ten-line output is compared, so any change in those lines counts as new
             ' output.
             If _TEXT <> _EO Then
-                ' Only the text after the last CR, or else the last LF, is appended, so each
-                ' change adds just the final line of the new tail.
-                If _TEXT.LastIndexOf(vbCr) > -1 Then
-                    tbTrace.Text &= _TEXT.Substring(_TEXT.LastIndexOf(vbCr))
-                Else
-                    tbTrace.Text &= _TEXT.Substring(_TEXT.LastIndexOf(vbLf))
-                End If
+                ' Only the final line of the new tail, with its line break, is appended: the text
+                ' after the last CR or LF that comes before the tail's own closing line break.
+                tbTrace.Text &= _TEXT.Substring(_TEXT.TrimEnd(ControlChars.Cr, ControlChars.Lf).LastIndexOfAny({ControlChars.Cr, ControlChars.Lf}) + 1)
                 tbTrace.Select(tbTrace.Text.Length, 0)
                 tbTrace.ScrollToCaret()
             End If
