@@ -37,6 +37,7 @@ Public Class TOKLTests
     Public Sub TheSkipUacListIsKeptAndFillsTheTrayMenu()
         Dim program As String = Script(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName()))
         Dim gone As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        Global.My.Settings.to_suac = ""
         Try
             TO_Services.LoadSUACList()
             TO_Services.LoadSUACApp(program)
@@ -53,6 +54,7 @@ Public Class TOKLTests
             Assert.Empty(tray.Items)
         Finally
             Global.My.Settings.to_suac = ""
+            Global.My.Settings.Save()
             TO_Services.LoadSUACList()
         End Try
     End Sub
