@@ -4,10 +4,11 @@ Imports Microsoft.Win32
 Imports Xunit
 
 Public Class CleanerTests
-    ' The clean and the scan pump messages (DoEvents). Without a WinForms context on the test threads, that
-    ' cannot start the runner's next test in the middle of this one.
+    ' The frame shows the cleaner after the splash has loaded the language, from which its lists take their captions.
     Shared Sub New()
-        WindowsFormsSynchronizationContext.AutoInstall = False
+        P_Declarer.startPath = AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c, "\"c)
+        Using New P_Splash()
+        End Using
     End Sub
 
     ''' <summary>Answers each modal dialog as a user would: names the file in a file dialog, and clicks Open, Yes, No or OK as given.</summary>

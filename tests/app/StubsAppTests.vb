@@ -8,7 +8,7 @@ Public Class StubsAppTests
         Dim answer As New Timer With {.Interval = 200}
         AddHandler answer.Tick,
             Sub()
-                For Each dialog As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                For Each dialog As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
                     Dim nameBox As ComboBox = dialog.Controls.OfType(Of ComboBox)().FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
                     If nameBox IsNot Nothing Then nameBox.Text = fileName
                     dialog.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text = "Save" OrElse b.Text = "No")?.PerformClick()
@@ -28,9 +28,16 @@ Public Class StubsAppTests
         Dim list As ListView = P_Services.GetResultList()
         list.Items.Clear()
         list.Items.Add(New ListViewItem(Enumerable.Range(1, list.Columns.Count).Select(Function(i) "cell" & i).ToArray()))
-        Using AnswerDialogs(file)
-            P_Services.OutputResources("CL")
-        End Using
+        ' The save dialog opens in the folder it showed last or, where that is gone, on the desktop, which this machine may lack.
+        Dim oldDesktop As String = Environment.GetEnvironmentVariable("XDG_DESKTOP_DIR")
+        Environment.SetEnvironmentVariable("XDG_DESKTOP_DIR", Path.GetTempPath())
+        Try
+            Using AnswerDialogs(file)
+                P_Services.OutputResources("CL")
+            End Using
+        Finally
+            Environment.SetEnvironmentVariable("XDG_DESKTOP_DIR", oldDesktop)
+        End Try
         Dim header As String = String.Join(vbTab, list.Columns.Cast(Of ColumnHeader)().Select(Function(c) c.Text.Trim()))
         Assert.Equal({header, String.Join(vbTab, list.Items(0).SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(s) s.Text))}, IO.File.ReadAllLines(file))
     End Sub

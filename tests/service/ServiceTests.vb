@@ -87,7 +87,8 @@ Public Class ServiceTests
             Threading.Thread.Sleep(1000)
             Dim lines As String() = File.ReadAllLines(Path.Combine(root, "am", Format(Now, "yyyyMM"), Format(Now, "dd") & ".log"))
             Dim logged = lines.Select(Function(l) String.Join(vbTab, l.Split(CChar(vbTab)).Skip(1).Take(2)).Replace(watched & Path.DirectorySeparatorChar, ""))
-            Assert.Equal({"created1" & vbTab & "a.txt", "created1" & vbTab & "f.doc", "modified1" & vbTab & "f.doc"}, logged.Distinct())
+            ' Mono's watcher may raise a file's events out of order.
+            Assert.Equal({"created1" & vbTab & "a.txt", "created1" & vbTab & "f.doc", "modified1" & vbTab & "f.doc"}, logged.Distinct().OrderBy(Function(l) l, StringComparer.Ordinal))
         Finally
             AM_Monitor.StopMonitor()
             Directory.Delete(root, True)
