@@ -174,7 +174,11 @@ Partial Public Class P_Frame
 
     Private Sub ni_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ni.Click
         If Not startPath Like "*Debug" Then On Error Resume Next
+        ' Mono raises Resize inside Show while the window is still minimised; _showing keeps
+        ' Me_Resize from hiding it again.
+        _showing = True
         MyBase.Show()
+        _showing = False
         WindowState = FormWindowState.Normal
         Activate()
     End Sub
