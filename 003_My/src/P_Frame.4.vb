@@ -152,6 +152,9 @@ Partial Public Class P_Frame
             _showing = False
         End If
         LoadSBs()
+        ' tPos may have ticked while the start waited in Load, where Hide has no effect; it
+        ' ticks once more now that the window is shown.
+        tPos.Start()
     End Sub
     ''' <summary>
     ''' It keeps polling until the key is verified, then shows the license once and stops.
