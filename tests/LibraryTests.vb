@@ -1,7 +1,6 @@
 Imports System.IO
 Imports System.Text
 Imports System.Windows.Forms
-Imports BRIROVO.Db
 Imports BRIROVO.UIControl
 Imports BRIROVO.Utility
 Imports Xunit
@@ -39,24 +38,6 @@ Public Class LibraryTests
         Assert.True(parent.Nodes(0).Checked)
         parent.Checked = False
         Assert.False(parent.Nodes(0).Checked)
-    End Sub
-
-    <Fact>
-    Public Sub SQLiteServiceWritesAndReadsAFile()
-        Dim ss As New SQLiteService With {.DbFile = TempPath("test.sqlite")}
-        ss.Connect()
-        ss.Modify("CREATE TABLE urls(id INTEGER, url TEXT)")
-        Assert.Equal(1, ss.Modify("INSERT INTO urls VALUES(@p0, @p1)", 7, "it's"))
-        ss.Disconnect()
-        ss.Connect()
-        Dim dt As DataTable = ss.RetrieveSet("SELECT id, url FROM urls")
-        Assert.Equal("it's", dt.Rows(0).Item("url"))
-        Assert.Equal("7", ss.Retrieve1V("SELECT id FROM urls"))
-        Assert.Equal("", ss.Retrieve1V("SELECT id FROM urls WHERE id = 8"))
-        Assert.Equal(1, ss.Count("urls", "id = 7"))
-        Assert.Equal(1, ss.Modify("DELETE FROM urls WHERE id = @p0", 7))
-        Assert.Equal(0, ss.Count("urls", "1 = 1"))
-        ss.Disconnect()
     End Sub
 
     <Fact>

@@ -49,15 +49,15 @@ Namespace Global.BRIROVO.Db
         End Function
 
         ''' <summary>
-        ''' Runs a statement with values(i) bound to @p&lt;i&gt;; returns the rows changed.
+        ''' Runs a statement with values(i) bound to @p&lt;i&gt;.
         ''' </summary>
-        Public Function Modify(ByVal sql As String, ByVal ParamArray values() As Object) As Integer
+        Public Sub Modify(ByVal sql As String, ByVal ParamArray values() As Object)
             Using cmd As New SqliteCommand(sql, _conn)
                 For i As Integer = 0 To values.Length - 1
                     cmd.Parameters.AddWithValue("@p" & i, values(i))
                 Next
-                Return cmd.ExecuteNonQuery()
+                cmd.ExecuteNonQuery()
             End Using
-        End Function
+        End Sub
     End Class
 End Namespace
