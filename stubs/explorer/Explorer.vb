@@ -5,10 +5,6 @@ Imports System.Diagnostics
 
 Module Explorer
     Function Main(args As String()) As Integer
-        If args.Length <> 1 Then
-            Console.Error.WriteLine("usage: explorer <address>")
-            Return 2
-        End If
         ' A path written with backslashes is turned into this system's form; an address is left as it is.
         Dim target As String = If(args(0).Contains("://"), args(0), args(0).Replace("\", "/"))
         Using p As Process = Process.Start(New ProcessStartInfo("xdg-open", """" & target & """") With {.UseShellExecute = False})

@@ -47,7 +47,6 @@ Module Regedit
             Case "HKEY_CURRENT_USER", "HKCU" : root = Registry.CurrentUser
             Case "HKEY_LOCAL_MACHINE", "HKLM" : root = Registry.LocalMachine
             Case "HKEY_CLASSES_ROOT", "HKCR" : root = Registry.ClassesRoot
-            Case "HKEY_USERS", "HKU" : root = Registry.Users
             Case Else : Return Nothing
         End Select
         If i < 0 Then Return root
