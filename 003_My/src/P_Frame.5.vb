@@ -167,7 +167,7 @@ Partial Public Class P_Frame
 
     Private Sub tPos_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tPos.Tick
         If Not startPath Like "*Debug" Then On Error Resume Next
-        ' Runs once: with start_pos "T" the window starts in the tray.
+        ' Ticks once per start: with start_pos "T" the window starts in the tray.
         If My.Settings.start_pos = "T" Then Me.Hide()
         tPos.Stop()
     End Sub

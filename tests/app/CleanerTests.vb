@@ -11,21 +11,6 @@ Public Class CleanerTests
         End Using
     End Sub
 
-    ''' <summary>Answers each modal dialog as a user would: names the file in a file dialog, and clicks Open, Yes, No or OK as given.</summary>
-    Private Shared Function AnswerDialogs(fileName As String, ParamArray buttons() As String) As Timer
-        Dim answer As New Timer With {.Interval = 200}
-        AddHandler answer.Tick,
-            Sub()
-                For Each dialog As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
-                    Dim nameBox As ComboBox = dialog.Controls.OfType(Of ComboBox)().FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
-                    If nameBox IsNot Nothing Then nameBox.Text = fileName
-                    dialog.Controls.OfType(Of Button)().FirstOrDefault(Function(b) buttons.Contains(b.Text))?.PerformClick()
-                Next
-            End Sub
-        answer.Start()
-        Return answer
-    End Function
-
     ''' <summary>The cleaner window, shown as the frame shows it, so that its buttons can be clicked.</summary>
     Private Shared Function Cleaner() As CLW
         Global.My.MyProject.Forms.CLW.Show()
@@ -66,7 +51,7 @@ Public Class CleanerTests
     <Fact>
     Public Sub FreeEditionCleansNineIssuesAtATime()
         Dim temp As String = ScanTemp(11)
-        Using AnswerDialogs("", "No")
+        Using ModulesTests.AnswerDialogs("", "No")
             Cleaner().bClean.PerformClick()
         End Using
         Assert.Equal(2, Directory.GetFiles(temp).Length)
@@ -96,7 +81,7 @@ Public Class CleanerTests
         Assert.Null(Registry.CurrentUser.OpenSubKey(muiCache).GetValue("C:\" & name & "\a.exe.FriendlyAppName"))
         Assert.StartsWith("C|2|", clw.lSum.Tag.ToString)
 
-        Using AnswerDialogs(Directory.GetFiles(CL_Declarer.clRegRestore, "*.reg").Single(), "Open", "Yes", "OK")
+        Using ModulesTests.AnswerDialogs(Directory.GetFiles(CL_Declarer.clRegRestore, "*.reg").Single(), "Open", "Yes", "OK")
             clw.bRegRestore.PerformClick()
         End Using
         ' regedit imports in a process of its own, and Mono's registry keeps in memory the keys this process has

@@ -12,16 +12,19 @@ Public Class ModulesTests
         Return root
     End Function
 
-    ''' <summary>Closes each message box shown while it runs.</summary>
-    Private Shared Function CloseMessages() As Timer
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               For Each d As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
-                                   d.DialogResult = DialogResult.OK
-                               Next
-                           End Sub
-        t.Start()
-        Return t
+    ''' <summary>Answers each modal dialog as a user would: names the file in a file dialog, and clicks Open, Yes, No or OK as given.</summary>
+    Friend Shared Function AnswerDialogs(fileName As String, ParamArray buttons() As String) As Timer
+        Dim answer As New Timer With {.Interval = 200}
+        AddHandler answer.Tick,
+            Sub()
+                For Each dialog As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
+                    Dim nameBox As ComboBox = dialog.Controls.OfType(Of ComboBox)().FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+                    If nameBox IsNot Nothing Then nameBox.Text = fileName
+                    dialog.Controls.OfType(Of Button)().FirstOrDefault(Function(b) buttons.Contains(b.Text))?.PerformClick()
+                Next
+            End Sub
+        answer.Start()
+        Return answer
     End Function
 
     <Fact>
@@ -59,7 +62,7 @@ Public Class ModulesTests
             row.SubItems.Add(Nosa("renamed1"))
             row.SubItems.AddRange({Path.Combine("dir", "old.txt"), "new.txt"})
             row.Selected = True
-            Using CloseMessages()
+            Using AnswerDialogs("", "OK")
                 w.tsmiPath.PerformClick()
             End Using
             Assert.Equal(Path.Combine("dir", "new.txt"), Clipboard.GetText())
@@ -73,7 +76,7 @@ Public Class ModulesTests
             .cbSettings.Items.Add("t")
             .lbSource.Items.Add(Path.Combine(root, "src"))
             .tbTarget.Text = Path.Combine(root, "src", "in")
-            Using CloseMessages()
+            Using AnswerDialogs("", "OK")
                 Assert.False(SRCheckSettings())
             End Using
             .tbTarget.Text = Path.Combine(root, "out")
