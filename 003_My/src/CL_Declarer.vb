@@ -2,7 +2,7 @@ Public Module CL_Declarer
 
     Public clCanceled As Boolean
     ''' <summary>
-    ''' The bytes found or cleaned in the current run.
+    ''' The bytes the current scan has found.
     ''' </summary>
     Public resSize As Long
     ''' <summary>

@@ -2497,7 +2497,7 @@ Cont:               _counter += 1
                             BRIROVO.Utility.TProcess.GetExternalOutput("vaultcmd", "/deletecreds:""Web Credentials"" /credtype:""Windows Web Password Credential"" /identity:""" & t(1) & """ /resource:""" & t(0) & """", String.Empty, String.Empty)
                     End Select
                 Case "CMD:"
-                    If d.ContainsKey("logName") Then ClearEventLog(d("logName"))
+                    ClearEventLog(d("logName"))
             End Select
             If Err.Number = 0 Then
                 n += 1 : lv.Items.Remove(lvi)
