@@ -3,21 +3,6 @@ Imports System.Windows.Forms
 Imports Xunit
 
 Public Class StubsAppTests
-    ''' <summary>Answers the app's modal dialogs as a user would: names the file in the save dialog, and says No to the question after it.</summary>
-    Private Shared Function AnswerDialogs(fileName As String) As Timer
-        Dim answer As New Timer With {.Interval = 200}
-        AddHandler answer.Tick,
-            Sub()
-                For Each dialog As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
-                    Dim nameBox As ComboBox = dialog.Controls.OfType(Of ComboBox)().FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
-                    If nameBox IsNot Nothing Then nameBox.Text = fileName
-                    dialog.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text = "Save" OrElse b.Text = "No")?.PerformClick()
-                Next
-            End Sub
-        answer.Start()
-        Return answer
-    End Function
-
     <Fact>
     Public Sub ExportToXlsWritesTheListRows()
         ' The save dialog's filter comes from the language file, which the splash loads.
@@ -32,7 +17,7 @@ Public Class StubsAppTests
         Dim oldDesktop As String = Environment.GetEnvironmentVariable("XDG_DESKTOP_DIR")
         Environment.SetEnvironmentVariable("XDG_DESKTOP_DIR", Path.GetTempPath())
         Try
-            Using AnswerDialogs(file)
+            Using ModulesTests.AnswerDialogs(file, "Save", "No")
                 P_Services.OutputResources("CL")
             End Using
         Finally
