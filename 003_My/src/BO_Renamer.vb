@@ -155,9 +155,9 @@ Public Class BO_Renamer
                     ' Paths that no longer exist are skipped and not reported as failures.
                     If FileIO.FileSystem.FileExists(a("path")) OrElse FileIO.FileSystem.DirectoryExists(a("path")) Then
                         cParent = IO.Path.GetDirectoryName(a("path"))
-                        ' GetDirectoryName already ends in "\" only at a root, e.g. "C:\a.txt"
-                        ' gives "C:\".
-                        If Strings.Right(cParent, 1) <> "\" Then cParent &= "\"
+                        ' GetDirectoryName already ends in the separator only at a root, e.g.
+                        ' "C:\a.txt" gives "C:\".
+                        If Strings.Right(cParent, 1) <> IO.Path.DirectorySeparatorChar Then cParent &= IO.Path.DirectorySeparatorChar
                         Try
                             Rename(a("path"), cParent & itm.SubItems(1).Text)
                             ' The main list item is found by its full path text and given the new

@@ -218,7 +218,11 @@ Public Class CLW
                         For Each regeditProcess As Process In Process.GetProcesses
                             If regeditProcess.ProcessName.ToLower = "regedit" Then regeditProcess.Kill() : Exit For
                         Next
-                        Registry.SetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Applets\Regedit", "LastKey", Split(itemCurrent("location").Replace("REG:", ""), "^:*")(0))
+                        ' Flushed so that the value is on disk before regedit, another process, reads it.
+                        Using regeditKey As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Applets\Regedit")
+                            regeditKey.SetValue("LastKey", Split(itemCurrent("location").Replace("REG:", ""), "^:*")(0))
+                            regeditKey.Flush()
+                        End Using
                         Shell("regedit", AppWinStyle.MaximizedFocus)
                 End Select
         End Select

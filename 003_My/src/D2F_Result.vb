@@ -262,15 +262,15 @@ Public Class D2F_Result
         Select Case size
             Case 0
                 Return cbSE.Checked
-            Case 1 To 16383
+            Case 1 To 10239
                 Return cbST.Checked
-            Case 16384 To 1048575
+            Case 10240 To 102399
                 Return cbSS.Checked
-            Case 1048576 To 134217727
+            Case 102400 To 1048575
                 Return cbSM.Checked
-            Case 134217728 To 1073741823
+            Case 1048576 To 16777215
                 Return cbSL.Checked
-            Case 1073741824 To 4294967295L
+            Case 16777216 To 134217727
                 Return cbSH.Checked
             Case Else
                 Return cbSG.Checked

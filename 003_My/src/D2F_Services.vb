@@ -84,22 +84,22 @@ Module D2F_Services
 
                 ' Skip settings
                 Select Case inf.Length
-                    ' Bands, in bytes: under 16 KiB, 16 KiB to under 1 MiB, 1 MiB to under 128
-                    ' MiB, 128 MiB to under 1 GiB, 1 GiB to under 4 GiB, and 4 GiB or more. A
-                    ' 20,000-byte file falls in the cbSS band.
+                    ' Bands, in bytes as the boxes are labelled (KB = 1024): under 10 KB, 10 KB to
+                    ' under 100 KB, 100 KB to under 1 MB, 1 MB to under 16 MB, 16 MB to under 128
+                    ' MB, and 128 MB or more. A 20,000-byte file falls in the cbSS band.
                     Case 0
                         If .cbSE.Checked = False Then Continue For
-                    Case 1 To 16383
+                    Case 1 To 10239
                         If .cbST.Checked = False Then Continue For
-                    Case 16384 To 1048575
+                    Case 10240 To 102399
                         If .cbSS.Checked = False Then Continue For
-                    Case 1048576 To 134217727
+                    Case 102400 To 1048575
                         If .cbSM.Checked = False Then Continue For
-                    Case 134217728 To 1073741823
+                    Case 1048576 To 16777215
                         If .cbSL.Checked = False Then Continue For
-                    Case 1073741824 To 4294967295L
+                    Case 16777216 To 134217727
                         If .cbSH.Checked = False Then Continue For
-                    Case Is > 4294967295L
+                    Case Is > 134217727
                         If .cbSG.Checked = False Then Continue For
                     Case Else
                         Continue For
@@ -229,17 +229,17 @@ Module D2F_Services
         Select Case inf.Length
             Case 0
                 If D2FW.cbSE.Checked = False Then Return
-            Case 1 To 16383
+            Case 1 To 10239
                 If D2FW.cbST.Checked = False Then Return
-            Case 16384 To 1048575
+            Case 10240 To 102399
                 If D2FW.cbSS.Checked = False Then Return
-            Case 1048576 To 134217727
+            Case 102400 To 1048575
                 If D2FW.cbSM.Checked = False Then Return
-            Case 134217728 To 1073741823
+            Case 1048576 To 16777215
                 If D2FW.cbSL.Checked = False Then Return
-            Case 1073741824 To 4294967295L
+            Case 16777216 To 134217727
                 If D2FW.cbSH.Checked = False Then Return
-            Case Is > 4294967295L
+            Case Is > 134217727
                 If D2FW.cbSG.Checked = False Then Return
             Case Else
                 Return
@@ -463,7 +463,7 @@ Module D2F_Services
             ' Load Size
             If My.Settings.sel_size.Length < 1 Then
                 ' Toggling ends with cbSA unchecked and makes its CheckedChanged run at least
-                ' once, whatever its earlier state. The bands from 1 MiB upward are then checked.
+                ' once, whatever its earlier state. The bands from 100 KB upward are then checked.
                 .cbSA.Checked = True
                 .cbSA.Checked = False
                 .cbSG.Checked = True

@@ -29,6 +29,7 @@ Public Class OPW
             ' value name, 2 recommended value, 3 original value, 4 type ("SZ" is written as a
             ' string, anything else as a DWord).
             strDic = lvi.Tag : strRV = strDic("reg_values").Split("*"c)
+            Dim differs As Boolean = False
             For Each strV2 As String In strRV
                 strV = strV2.Split("|"c)
                 ' An empty original means the value did not exist before, so restoring deletes it.
@@ -42,17 +43,18 @@ Public Class OPW
                 Else
                     Microsoft.Win32.Registry.SetValue(strV(0), strV(1), strV(3), CType(IIf(strV(4) = "SZ", Microsoft.Win32.RegistryValueKind.String, Microsoft.Win32.RegistryValueKind.DWord), Microsoft.Win32.RegistryValueKind))
                 End If
-                ' An item whose original differs from the recommended value is shown as "no" in
-                ' red and stays checked. Only an item whose originals all equal the recommended
-                ' values is marked "yes" and unchecked.
-                If strV(2) <> strV(3) Then
-                    ' current.lang stores the untranslated key so LoadLangText can translate the
-                    ' cell again later.
-                    lvi.SubItems(2).Text = Nosa("no") : strDic("current.lang") = "no" : lvi.SubItems(2).ForeColor = Drawing.Color.FromArgb(243, 82, 37) : GoTo NextItem
-                End If
+                If strV(2) <> strV(3) Then differs = True
             Next
-            lvi.SubItems(2).Text = Nosa("yes") : strDic("current.lang") = "yes" : lvi.Checked = False : lvi.SubItems(2).ForeColor = Drawing.Color.FromArgb(0, 174, 29)
-NextItem:
+            ' Once every value is restored, an item whose original differs from the recommended
+            ' value is shown as "no" in red and stays checked. Only an item whose originals all
+            ' equal the recommended values is marked "yes" and unchecked.
+            If differs Then
+                ' current.lang stores the untranslated key so LoadLangText can translate the
+                ' cell again later.
+                lvi.SubItems(2).Text = Nosa("no") : strDic("current.lang") = "no" : lvi.SubItems(2).ForeColor = Drawing.Color.FromArgb(243, 82, 37)
+            Else
+                lvi.SubItems(2).Text = Nosa("yes") : strDic("current.lang") = "yes" : lvi.Checked = False : lvi.SubItems(2).ForeColor = Drawing.Color.FromArgb(0, 174, 29)
+            End If
             System.Windows.Forms.Application.DoEvents()
         Next
         ' lSum.Tag keeps "kind|count|seconds" so LoadLangText can rebuild the summary in another

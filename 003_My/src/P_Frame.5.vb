@@ -47,13 +47,12 @@ Partial Public Class P_Frame
             Case e.CloseReason = CloseReason.UserClosing
                 If MsgBox(Nosa("ask_exit"), MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question) <> MsgBoxResult.Yes Then e.Cancel = True
         End Select
-    End Sub
-
-    Private Sub Me_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
-        If Not startPath Like "*Debug" Then On Error Resume Next
-        RASaveSettings()
-        RACleanData()
-        SaveScanScope()
+        ' Saved while the module windows still hold what was set; once closed they are disposed.
+        If Not e.Cancel Then
+            RASaveSettings()
+            RACleanData()
+            SaveScanScope()
+        End If
     End Sub
 
     ''' <summary>

@@ -68,4 +68,24 @@ Public Class BOTests
         End With
         Directory.Delete(dir, True)
     End Sub
+
+    <Fact>
+    Public Sub RenameGivesTheTargetListTheNewPath()
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "bo-rename-" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(dir)
+        Dim f As String = Path.Combine(dir, "a.txt")
+        File.WriteAllText(f, "a")
+        Global.My.MyProject.Forms.BOW.tlvTarget.Items.Clear()
+        Global.My.MyProject.Forms.BOW.tlvTarget.Items.Add(f)
+        Dim renamer As BO_Renamer = Global.My.MyProject.Forms.BO_Renamer
+        ' Once the renamer shows, the pattern is typed and OK clicked; the question and the notice that follow are answered Yes and OK.
+        Dim typed As Boolean = False
+        Using t As New Timer With {.Interval = 100}, answer As Timer = ModulesTests.AnswerDialogs("", "Yes", "OK")
+            AddHandler t.Tick, Sub() If renamer.Visible AndAlso Not typed Then typed = True : renamer.tbPattern.Text = "DOC_#" : renamer.bOK.PerformClick() : renamer.Close()
+            t.Start()
+            BORenameResources(f)
+        End Using
+        Assert.Equal(Path.Combine(dir, "DOC_1.txt"), Global.My.MyProject.Forms.BOW.tlvTarget.Items(0).Text)
+        Directory.Delete(dir, True)
+    End Sub
 End Class

@@ -49,6 +49,25 @@ Public Class D2FTests
         Assert.Equal(2, Rows().Count(Function(r) Not r.Checked))
     End Sub
 
+    <Fact>
+    Public Sub FindTakesEachSizeIntoTheBandItsBoxNames()
+        ' 500,000 bytes is Medium (100 KB~1 MB-), 1.5 MiB is Large (1~16 MB-).
+        Dim root As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        Directory.CreateDirectory(root)
+        File.WriteAllBytes(Path.Combine(root, "m"), New Byte(499999) {})
+        File.WriteAllBytes(Path.Combine(root, "l"), New Byte(1572863) {})
+        With Global.My.MyProject.Forms.D2FW
+            .cbSA.Checked = True
+            .cbSA.Checked = False
+            .cbSM.Checked = True
+            .cbTA.Checked = False
+            .cbTNoExt.Checked = True
+        End With
+        D2F_Declarer.scannedResult.Clear()
+        D2F_Services.ScanFiles(root, False)
+        Assert.Equal({500000L}, D2F_Declarer.scannedResult.Keys)
+    End Sub
+
     <Theory>
     <InlineData(True, 0)>
     <InlineData(False, 1)>

@@ -24,12 +24,12 @@ Public Class OPRATests
         Dim opw As OPW = Global.My.MyProject.Forms.OPW
         opw.Show()
         opw.tlv.Items.Clear()
-        ' Two items as the frame builds them, each wanting its own DWORD set to 1, which did not exist before.
+        ' Two items as the frame builds them, each wanting its own two DWORDs set to 1, which did not exist before.
         For Each name As String In {"A", "B"}
             Dim row As ListViewItem = opw.tlv.Items.Add(name)
             row.UseItemStyleForSubItems = False
             row.SubItems.AddRange({name, "", ""})
-            row.Tag = New Dictionary(Of String, String) From {{"reg_values", key & "|" & name & "|1||DWORD"}}
+            row.Tag = New Dictionary(Of String, String) From {{"reg_values", key & "|" & name & "|1||DWORD*" & key & "|" & name & "2|1||DWORD"}}
             row.Checked = True
         Next
 
@@ -41,6 +41,7 @@ Public Class OPRATests
             opw.bOptimize.PerformClick()
         End Using
         Assert.Equal(1, Registry.GetValue(key, "A", Nothing))
+        Assert.Equal(1, Registry.GetValue(key, "A2", Nothing))
         Assert.Null(Registry.GetValue(key, "B", Nothing))
         Assert.Equal({False, True}, opw.tlv.Items.Cast(Of ListViewItem).Select(Function(r) r.Checked))
 
@@ -54,6 +55,7 @@ Public Class OPRATests
             opw.bRestore.PerformClick()
         End Using
         Assert.Null(Registry.GetValue(key, "A", Nothing))
+        Assert.Null(Registry.GetValue(key, "A2", Nothing))
         Assert.Equal(2, opw.tlv.CheckedItems.Count)
         Registry.CurrentUser.DeleteSubKeyTree(key.Substring("HKEY_CURRENT_USER\".Length))
     End Sub

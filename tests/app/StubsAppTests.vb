@@ -10,6 +10,11 @@ Public Class StubsAppTests
         Using New P_Splash()
         End Using
         Dim file As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName() & ".xls")
+        ' As when the frame shows the cleaner's System list: the optimizer is not the open window, and the
+        ' cleaner's captions come from the language loaded.
+        Global.My.MyProject.Forms.OPW.Text = "NC"
+        Global.My.MyProject.Forms.CLW.rbSys.Checked = True
+        Global.My.MyProject.Forms.CLW.LoadLangText()
         Dim list As ListView = P_Services.GetResultList()
         list.Items.Clear()
         list.Items.Add(New ListViewItem(Enumerable.Range(1, list.Columns.Count).Select(Function(i) "cell" & i).ToArray()))
@@ -24,7 +29,9 @@ Public Class StubsAppTests
             Environment.SetEnvironmentVariable("XDG_DESKTOP_DIR", oldDesktop)
         End Try
         Dim header As String = String.Join(vbTab, list.Columns.Cast(Of ColumnHeader)().Select(Function(c) c.Text.Trim()))
-        Assert.Equal({header, String.Join(vbTab, list.Items(0).SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(s) s.Text))}, IO.File.ReadAllLines(file))
+        Dim row As String = String.Join(vbTab, list.Items(0).SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(s) s.Text))
+        list.Items.Clear()
+        Assert.Equal({header, row}, IO.File.ReadAllLines(file))
     End Sub
 
     <Fact>
