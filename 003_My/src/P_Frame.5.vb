@@ -47,11 +47,12 @@ Partial Public Class P_Frame
             Case e.CloseReason = CloseReason.UserClosing
                 If MsgBox(Nosa("ask_exit"), MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question) <> MsgBoxResult.Yes Then e.Cancel = True
         End Select
-        ' Saved while the module windows still hold what was set; once closed they are disposed.
+        ' Saved while the module windows still hold what was set; once closed they are disposed. A
+        ' window not opened in this session holds only its defaults, so it saves nothing.
         If Not e.Cancel Then
-            RASaveSettings()
+            If RAW.Created Then RASaveSettings()
             RACleanData()
-            SaveScanScope()
+            If D2FW.Created Then SaveScanScope()
         End If
     End Sub
 
