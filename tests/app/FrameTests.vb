@@ -41,4 +41,19 @@ Public Class FrameTests
         Assert.True(f.IsDisposed)
         Assert.Equal("S", d2f.bFind.Tag)
     End Sub
+
+    <Fact>
+    Public Sub ExitSavesTheDuplicatesScopeSetInTheSession()
+        Dim folder As String = IO.Path.GetTempPath().TrimEnd(IO.Path.DirectorySeparatorChar)
+        Dim f As P_Frame = ShowFrame("D", "")
+        With f.MdiChildren.OfType(Of D2FW).Single()
+            .rbFF.Checked = True
+            .lbFF.Items.Clear()
+            .lbFF.Items.Add(folder)
+        End With
+        Using ModulesTests.AnswerDialogs("", "Yes")
+            f.Close()
+        End Using
+        Assert.Equal("OF|" & folder, Global.My.MySettings.Default.sel_res)
+    End Sub
 End Class
