@@ -17,9 +17,9 @@ Module AM_Monitor
                     With AM_Declarer.watchers(c)
                         .IncludeSubdirectories = True
                         .Path = pr.Name
-                        ' Without LastWrite or Size, Changed is raised only for name and attribute
-                        ' changes.
-                        .NotifyFilter = NotifyFilters.FileName Or NotifyFilters.DirectoryName Or NotifyFilters.Attributes
+                        ' With LastWrite, Changed is raised for content writes as well as name and
+                        ' attribute changes.
+                        .NotifyFilter = NotifyFilters.FileName Or NotifyFilters.DirectoryName Or NotifyFilters.Attributes Or NotifyFilters.LastWrite
                         AddHandler .Changed, AddressOf Changed
                         AddHandler .Created, AddressOf Changed
                         AddHandler .Deleted, AddressOf Changed
@@ -48,7 +48,7 @@ Module AM_Monitor
                         .IncludeSubdirectories = True
                         .Path = res
                     End If
-                    .NotifyFilter = NotifyFilters.FileName Or NotifyFilters.DirectoryName Or NotifyFilters.Attributes
+                    .NotifyFilter = NotifyFilters.FileName Or NotifyFilters.DirectoryName Or NotifyFilters.Attributes Or NotifyFilters.LastWrite
                     AddHandler .Changed, AddressOf Changed
                     AddHandler .Created, AddressOf Changed
                     AddHandler .Deleted, AddressOf Changed
@@ -120,7 +120,7 @@ Module AM_Monitor
         On Error Resume Next
         ' The service log and today's monitor log are skipped, so writing an entry does not raise
         ' another event that writes another entry.
-        If Not fullPath.ToLower = (P_Declarer.dataPath & "\service.log").ToLower AndAlso Not fullPath.ToLower = (AM_Declarer.logPath & "\" & Format(NewNow(), "yyyyMM") & "\" & Format(NewNow(), "dd") & ".log").ToLower Then
+        If Not fullPath.ToLower = (P_Declarer.dataPath & Path.DirectorySeparatorChar & "service.log").ToLower AndAlso Not fullPath.ToLower = (AM_Declarer.logPath & Path.DirectorySeparatorChar & Format(NewNow(), "yyyyMM") & Path.DirectorySeparatorChar & Format(NewNow(), "dd") & ".log").ToLower Then
             ' The text after the last dot anywhere in the path counts as the extension, so
             ' "c:\a.b\file" gives "b\file".
             If fullPath.Contains(".") Then

@@ -27,7 +27,7 @@ Public Class Service
         ' The base folder ends in a separator on Windows, but not under mono-service.
         P_Declarer.startPath = AppDomain.CurrentDomain.BaseDirectory.TrimEnd("\"c, "/"c) & IO.Path.DirectorySeparatorChar
         P_Declarer.dataPath = BRIROVO.Utility.TFile.ReadIni(P_Declarer.startPath & "path.ini", "Path", "data")
-        AM_Declarer.logPath = P_Declarer.dataPath & "\am"
+        AM_Declarer.logPath = P_Declarer.dataPath & IO.Path.DirectorySeparatorChar & "am"
         SR_Declarer.srConfigFile = P_Declarer.dataPath & "\sr.xml"
         ' Retries every 60 seconds until the settings folder exists and holds a matching file; the
         ' path is rebuilt from path.ini on each pass.

@@ -53,10 +53,10 @@ Public Class P_ResourcesSelector
             End If
             If OPTW.lbAMExcludeRes.Items.Count > 0 Then
                 For Each item In OPTW.lbAMExcludeRes.Items
-                    ' A "\" is appended unless already present, so the case-insensitive prefix
+                    ' The separator is appended unless already present, so the case-insensitive prefix
                     ' search finds only entries under the excluded folder: "C:\Data" becomes
                     ' "C:\Data\", which matches "C:\Data\Logs" but not "C:\Database".
-                    i = lbSelected.FindString(IIf(item.ToString.Substring(item.ToString.Length - 1) <> "\", item.ToString & "\", item.ToString).ToString)
+                    i = lbSelected.FindString(IIf(item.ToString.Substring(item.ToString.Length - 1) <> DirectorySeparatorChar, item.ToString & DirectorySeparatorChar, item.ToString).ToString)
                     If i <> -1 Then
                         MsgBox(Nosa("monitor_sub") & vbNewLine & lbSelected.Items(i).ToString, vbInformation)
                         Exit Sub
@@ -94,7 +94,7 @@ Public Class P_ResourcesSelector
                 For Each item In lbSelected.Items
                     ' Same prefix rule, reversed: this finds a monitored entry lying under an item
                     ' being excluded.
-                    i = OPTW.lbAMNeedRes.FindString(IIf(item.ToString.Substring(item.ToString.Length - 1) <> "\", item.ToString & "\", item.ToString).ToString)
+                    i = OPTW.lbAMNeedRes.FindString(IIf(item.ToString.Substring(item.ToString.Length - 1) <> DirectorySeparatorChar, item.ToString & DirectorySeparatorChar, item.ToString).ToString)
                     If i <> -1 Then
                         MsgBox(Nosa("exclude_parent") & vbNewLine & OPTW.lbAMNeedRes.Items(i).ToString, vbInformation)
                         Exit Sub

@@ -55,6 +55,31 @@ Public Class ModulesTests
     End Sub
 
     <Fact>
+    Public Sub ActivitySelectorRefusesAWatchedFolderInsideAnExcludedOneAndTheReverse()
+        Dim root As String = Folders("in"), inside As String = Path.Combine(root, "in")
+        With Global.My.MyProject.Forms.OPTW
+            .lbAMExcludeRes.Items.Add(root)
+            .rbAMOnlyRes.Checked = False
+            Using s As New P_ResourcesSelector With {.Tag = "OPTAMSPECIAL"}, answer As Timer = AnswerDialogs("", "OK")
+                s.Show()
+                s.lbSelected.Items.Add(inside)
+                s.bOK.PerformClick()
+            End Using
+            Assert.False(.rbAMOnlyRes.Checked)
+            .lbAMExcludeRes.Items.Clear()
+            .lbAMNeedRes.Items.Add(inside)
+            .rbAMOnlyRes.Checked = True
+            Using s As New P_ResourcesSelector With {.Tag = "OPTAMEXCLUDE"}, answer As Timer = AnswerDialogs("", "OK")
+                s.Show()
+                s.lbSelected.Items.Add(root)
+                s.bOK.PerformClick()
+            End Using
+            Assert.Equal(0, .lbAMExcludeRes.Items.Count)
+            .lbAMNeedRes.Items.Clear()
+        End With
+    End Sub
+
+    <Fact>
     Public Sub ActivityCopyPathOfARenamedRowGivesTheNewPath()
         Using w As New AMW
             w.Show()

@@ -66,7 +66,9 @@ Public Class ServiceTests
         Dim root As String = TempFolder(), watched As String = Path.Combine(root, "watched")
         Directory.CreateDirectory(Path.Combine(watched, "skip"))
         WinExt.P_Declarer.xeL = New XmlDocument().CreateElement("LANG_TEXT")
-        WinExt.AM_Declarer.logPath = Path.Combine(root, "am")
+        ' The day log lies in the watched folder; its own writes must not be logged.
+        WinExt.AM_Declarer.logPath = Path.Combine(watched, "am")
+        Directory.CreateDirectory(Path.Combine(watched, "am", Format(Now, "yyyyMM")))
         WinExt.AM_Declarer.resources = watched
         WinExt.AM_Declarer.excludeRes = "|" & Path.Combine(watched, "skip").ToLower
         WinExt.AM_Declarer.actions = "CM"
@@ -78,6 +80,8 @@ Public Class ServiceTests
             File.WriteAllText(Path.Combine(watched, "a.txt"), "")
             File.WriteAllText(Path.Combine(watched, "b.tmp"), "")
             File.WriteAllText(Path.Combine(watched, "skip", "c.txt"), "")
+            File.AppendAllText(Path.Combine(watched, "a.txt"), "more")
+            Threading.Thread.Sleep(500)
             File.Delete(Path.Combine(watched, "a.txt"))
             Threading.Thread.Sleep(1000)
             WinExt.AM_Declarer.types = ".doc"
@@ -85,10 +89,10 @@ Public Class ServiceTests
             File.WriteAllText(Path.Combine(watched, "f.doc"), "")
             File.SetAttributes(Path.Combine(watched, "f.doc"), FileAttributes.ReadOnly)
             Threading.Thread.Sleep(1000)
-            Dim lines As String() = File.ReadAllLines(Path.Combine(root, "am", Format(Now, "yyyyMM"), Format(Now, "dd") & ".log"))
+            Dim lines As String() = File.ReadAllLines(Path.Combine(watched, "am", Format(Now, "yyyyMM"), Format(Now, "dd") & ".log"))
             Dim logged = lines.Select(Function(l) String.Join(vbTab, l.Split(CChar(vbTab)).Skip(1).Take(2)).Replace(watched & Path.DirectorySeparatorChar, ""))
             ' Mono's watcher may raise a file's events out of order.
-            Assert.Equal({"created1" & vbTab & "a.txt", "created1" & vbTab & "f.doc", "modified1" & vbTab & "f.doc"}, logged.Distinct().OrderBy(Function(l) l, StringComparer.Ordinal))
+            Assert.Equal({"created1" & vbTab & "a.txt", "created1" & vbTab & "f.doc", "modified1" & vbTab & "a.txt", "modified1" & vbTab & "f.doc"}, logged.Distinct().OrderBy(Function(l) l, StringComparer.Ordinal))
         Finally
             AM_Monitor.StopMonitor()
             Directory.Delete(root, True)
