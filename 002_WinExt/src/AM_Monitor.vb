@@ -1,5 +1,6 @@
 Imports System.IO
 Module AM_Monitor
+    Private ReadOnly logLock As New Object
     Public Sub Start()
         On Error Resume Next
         ' "A" means every ready drive except CD drives. The watcher array grows only for drives
@@ -175,10 +176,14 @@ Module AM_Monitor
         On Error Resume Next
         ' Entries go to one folder per month (yyyyMM) and one file per day (dd.log), matching the
         ' path CheckConditions skips.
-        Dim logPath As String = AM_Declarer.logPath & "\" & Format(NewNow(), "yyyyMM")
-        If Not FileIO.FileSystem.DirectoryExists(logPath) Then FileIO.FileSystem.CreateDirectory(logPath)
-        Dim sw As New StreamWriter(logPath & "\" & Format(NewNow(), "dd") & ".log", True, System.Text.Encoding.UTF8)
-        sw.WriteLine(Format(NewNow(), "D") & " " & Format(NewNow(), "T") & vbTab & log)
-        sw.Close()
+        ' Watchers may raise events on several threads at once (Mono does for one watcher); one
+        ' entry is written at a time, so none is lost to the file being open.
+        SyncLock logLock
+            Dim logPath As String = AM_Declarer.logPath & "\" & Format(NewNow(), "yyyyMM")
+            If Not FileIO.FileSystem.DirectoryExists(logPath) Then FileIO.FileSystem.CreateDirectory(logPath)
+            Dim sw As New StreamWriter(logPath & "\" & Format(NewNow(), "dd") & ".log", True, System.Text.Encoding.UTF8)
+            sw.WriteLine(Format(NewNow(), "D") & " " & Format(NewNow(), "T") & vbTab & log)
+            sw.Close()
+        End SyncLock
     End Sub
 End Module
