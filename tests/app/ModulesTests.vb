@@ -57,23 +57,22 @@ Public Class ModulesTests
     <Fact>
     Public Sub ActivitySelectorRefusesAWatchedFolderInsideAnExcludedOneAndTheReverse()
         Dim root As String = Folders("in"), inside As String = Path.Combine(root, "in")
+        Dim pickAndOK = Sub(tag As String, res As String)
+                            Using s As New P_ResourcesSelector With {.Tag = tag}, answer As Timer = AnswerDialogs("", "OK")
+                                s.Show()
+                                s.lbSelected.Items.Add(res)
+                                s.bOK.PerformClick()
+                            End Using
+                        End Sub
         With Global.My.MyProject.Forms.OPTW
             .lbAMExcludeRes.Items.Add(root)
             .rbAMOnlyRes.Checked = False
-            Using s As New P_ResourcesSelector With {.Tag = "OPTAMSPECIAL"}, answer As Timer = AnswerDialogs("", "OK")
-                s.Show()
-                s.lbSelected.Items.Add(inside)
-                s.bOK.PerformClick()
-            End Using
+            pickAndOK("OPTAMSPECIAL", inside)
             Assert.False(.rbAMOnlyRes.Checked)
             .lbAMExcludeRes.Items.Clear()
             .lbAMNeedRes.Items.Add(inside)
             .rbAMOnlyRes.Checked = True
-            Using s As New P_ResourcesSelector With {.Tag = "OPTAMEXCLUDE"}, answer As Timer = AnswerDialogs("", "OK")
-                s.Show()
-                s.lbSelected.Items.Add(root)
-                s.bOK.PerformClick()
-            End Using
+            pickAndOK("OPTAMEXCLUDE", root)
             Assert.Equal(0, .lbAMExcludeRes.Items.Count)
             .lbAMNeedRes.Items.Clear()
         End With
