@@ -6,7 +6,7 @@ Imports Xunit.Sdk
 <Assembly: Xunit.CollectionBehavior(DisableTestParallelization:=True)>
 <Assembly: Xunit.TestFramework("AppTestFramework", "Tests")>
 
-''' <summary>xunit's own framework, with the setting that every test needs made once, before any test runs.</summary>
+''' <summary>xunit's own framework, with the settings that every test needs made once, before any test runs.</summary>
 Public Class AppTestFramework
     Inherits XunitTestFramework
 
@@ -15,5 +15,8 @@ Public Class AppTestFramework
     Public Sub New(messageSink As IMessageSink)
         MyBase.New(messageSink)
         WindowsFormsSynchronizationContext.AutoInstall = False
+        ' The settings the app has after its first start, made as My/MyApplication.vb makes them.
+        P_Services.UpgradeSettings()
+        If Global.My.Settings.exclude.Length < 1 Then Global.My.Settings.lang = "en" : P_Services.InitSettings()
     End Sub
 End Class
