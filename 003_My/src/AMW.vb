@@ -230,7 +230,7 @@ Public Partial Class AMW
 							If s.Length > 0 Then
 								' One drive not yet covered is enough to carry on with the normal
 								' exclusion.
-								If Not sTemp.ToLower.Contains(s.ToLower) Then GoTo AllClear
+								If Not sTemp.ToLower.Contains("|" & s.ToLower & "|") Then GoTo AllClear
 							End If
 						Next
 
@@ -242,6 +242,7 @@ AllClear:
 
 							If colRes.Contains(sR.ToLower) Then
 								MsgBox(Nosa("remove_monitor") & vbCrLf & sR, MsgBoxStyle.Information)
+								Exit Sub
 							ElseIf FileIO.FileSystem.DirectoryExists(sR) Then
 								For Each s As String In colRes
 									' "\*" limits matches to children: "D:\Data" gives
