@@ -54,7 +54,9 @@ Module AM_Services
 
                     ' Each line needs at least four tab-separated fields. Any extra fields are
                     ' ignored.
+                    fields = Nothing
                     fields = pe.ReadFields
+                    If fields Is Nothing OrElse fields.Length < 4 Then Continue Do
 
                     row_item = .tlv.Items.Add(fields(0))
                     row_item.SubItems.Add(fields(1))
@@ -186,6 +188,11 @@ Module AM_Services
             .Save()
 
         End With
+
+        If Err.Number <> 0 Then
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+            Exit Sub
+        End If
 
         MsgBox(P_Services.Nosa("save_succ"), MsgBoxStyle.Information)
 
