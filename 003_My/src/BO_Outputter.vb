@@ -90,8 +90,8 @@ Public Class BO_Outputter
                 cbAccessed.Enabled = rbCustom.Checked
                 lUnit.Enabled = rbCustom.Checked
                 pUnit.Enabled = rbCustom.Checked
-                lPrecision.Enabled = rbCustom.Checked
-                nudPrecision.Enabled = rbCustom.Checked
+                lPrecision.Enabled = rbCustom.Checked AndAlso Not rbSmart.Checked AndAlso Not rbBytes.Checked
+                nudPrecision.Enabled = rbCustom.Checked AndAlso Not rbSmart.Checked AndAlso Not rbBytes.Checked
             Case "rbBytes"
                 lPrecision.Enabled = Not rbBytes.Checked              'Precison availability in Bytes mode
                 nudPrecision.Enabled = Not rbBytes.Checked
