@@ -48,7 +48,10 @@ Public Class BO_Renamer
 
         ' Overwrites the selected entry with the current fields, e.g. "Photos:*_##:1:NO" becomes
         ' "Photos:*_###:1:NO" after a third # is typed.
-        My.Settings.bo_rename_temps = My.Settings.bo_rename_temps.Replace(selTemp, cbTemplates.Text & ":" & tbPattern.Text.Trim & ":" & nudStart.Value & ":" & GetCaseCodeByIndex(cbCase.SelectedIndex))
+        If selTemp.Length > 0 Then
+            temps(Array.IndexOf(temps, selTemp)) = cbTemplates.Text & ":" & tbPattern.Text.Trim & ":" & nudStart.Value & ":" & GetCaseCodeByIndex(cbCase.SelectedIndex)
+            My.Settings.bo_rename_temps = Join(temps, "|")
+        End If
         My.Settings.Save()
 
         BORenamePreview(tbPattern.Text, CInt(nudStart.Value), GetCaseCodeByIndex(cbCase.SelectedIndex), tlvPreview)
