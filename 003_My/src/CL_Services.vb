@@ -836,7 +836,9 @@ Cont1:      _counter += 1
             ElseIf typeID = "reg.rsi" Then
                 ' Command lines are cut to the program: a quoted "C:\P\t.exe" followed by " /min"
                 ' gives "C:\P\t.exe".
+                If _tmp.ToLower.Contains(".exe") = False Then GoTo Cont
                 tmpStr = Split(_tmp.Replace(Chr(34), ""), ".exe", , CompareMethod.Text)(0).Trim & ".exe"
+                If tmpStr.Contains(":") = False Then GoTo Cont
             End If
             If FileIO.FileSystem.FileExists(tmpStr) = False Then
                 _lvi = CLW.tlvReg.Items.Add(Nosa(typeID))
@@ -996,9 +998,8 @@ Cont1:          _counter += 1
             For Each T As String In _regThings
                 ' T is one UserData subkey; its patches are checked first, then its products.
                 _rk = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(path.Replace("HKLM\", "") & "\" & T & "\Patches")
-                ' A missing Patches key jumps straight to Cont2, so that subkey's Products are not
-                ' checked either.
-                If _rk Is Nothing Then GoTo Cont2
+                ' A missing Patches key jumps straight to the Products check of that subkey.
+                If _rk Is Nothing Then GoTo Prods
                 _regSubThings = _rk.GetSubKeyNames
                 _rk.Close()
                 For Each subT As String In _regSubThings
@@ -1025,7 +1026,7 @@ Cont1:          _counter += 1
                     End If
                 Next
 
-                _rk = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(path.Replace("HKLM\", "") & "\" & T & "\Products")
+Prods:          _rk = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(path.Replace("HKLM\", "") & "\" & T & "\Products")
                 If _rk Is Nothing Then GoTo Cont2
                 _regSubThings = _rk.GetSubKeyNames
                 _rk.Close()
@@ -1192,6 +1193,7 @@ Cont:       _counter += 1
                 If _tmp.ToLower Like "rundll*" Then GoTo Cont
                 tmpStr = _tmp
                 _tmp = Split(_tmp.Replace(Chr(34), ""), ".exe", , CompareMethod.Text)(0).Trim & ".exe"
+                If _tmp.Contains(":") = False Then GoTo Cont
                 If _tmp.Contains("?") Then GoTo Cont
                 ' An existing uninstaller keeps the entry off the list. Only missing ones reach
                 ' the listing below.
@@ -1339,8 +1341,9 @@ Cont:       _counter += 1
                 ' An empty extension is a substring of every list, so files without one would
                 ' always pass. They are rejected here instead.
                 If IO.Path.GetExtension(tmpFile.FullName).Length = 0 Then GoTo NextFile
-                ' Matching is by substring, ignoring case: ".etl" is found in ".log.etl.".
-                If ext.ToLower.Contains(IO.Path.GetExtension(tmpFile.FullName).ToLower) = False Then
+                ' Matching is by substring with the closing dot, ignoring case: ".etl." is found
+                ' in ".log.etl.".
+                If ext.ToLower.Contains(IO.Path.GetExtension(tmpFile.FullName).ToLower & ".") = False Then
                     GoTo NextFile
                 End If
             End If
@@ -1870,7 +1873,7 @@ Cont:       _counter += 1
                 For Each tmpStr As String In regThings
                     _rk = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Office\" & tmpStr)
                     If _rk Is Nothing Then
-                        _rk.Close()
+                        Continue For
                     Else
                         regSubThings = _rk.GetSubKeyNames
                         _rk.Close()
