@@ -30,10 +30,10 @@ Public Class D2F_CheckByPaths
 
             Case "lFind"
                 ' Whitespace-only input does nothing, but the untrimmed text is what gets matched;
-                ' ?, *, # and [ in it act as Like wildcards.
+                ' ?, *, # and [ in it act as Like wildcards; a [ with no closing ] is matched as itself.
                 If tbFind.Text.Trim.Length() < 1 Then Exit Sub
                 For i = 0 To clb.Items.Count - 1
-                    If clb.Items(i).ToString.ToLower Like "*" & tbFind.Text.ToLower & "*" Then clb.SetItemChecked(i, True)
+                    If clb.Items(i).ToString.ToLower Like FindPattern(tbFind.Text.ToLower) Then clb.SetItemChecked(i, True)
                 Next i
 
             ' Overrides every item, including ones checked by a search.
@@ -43,6 +43,16 @@ Public Class D2F_CheckByPaths
                 Next i
         End Select
     End Sub
+
+    Private Function FindPattern(ByVal text As String) As String
+        Dim pattern = "*" & text & "*"
+        Try
+            Dim unused = "a" Like pattern
+        Catch ex As Exception
+            pattern = "*" & text.Replace("[", "[[]") & "*"
+        End Try
+        Return pattern
+    End Function
 
     Sub New()
         InitializeComponent()
@@ -56,8 +66,6 @@ Public Class D2F_CheckByPaths
         cbAll.Top = lOK.Top + (lOK.Height - cbAll.Height) / 2
         tbFind.Top = lOK.Top + (lOK.Height - tbFind.Height) / 2
         tbFind.Left = cbAll.Left + cbAll.Width + 9
-        lFind.Left = lOK.Left - 9 - lFind.Width
-        tbFind.Width = lFind.Left - 9 - tbFind.Left
         ClientSize = New Size(ClientSize.Width, lOK.Top + lOK.Height + 9)
         ' Runs after LoadLangText so each label's width fits its translated text; height stays 27.
         lCancel.AutoSize = True
@@ -70,6 +78,8 @@ Public Class D2F_CheckByPaths
         lOK.Size = New Size(buttonWidth, 27)
         lCancel.Left = ClientSize.Width - 9 - lCancel.Width
         lOK.Left = lCancel.Left - 9 - lOK.Width
+        lFind.Left = lOK.Left - 9 - lFind.Width
+        tbFind.Width = lFind.Left - 9 - tbFind.Left
     End Sub
     Private Sub LoadLangText()
         If Not P_Declarer.startPath Like "*Debug" Then On Error Resume Next
