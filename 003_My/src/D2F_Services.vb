@@ -33,7 +33,7 @@ Module D2F_Services
                 ' Adding a backslash to both sides makes an excluded c:\foo match c:\foo and
                 ' c:\foo\bar but not c:\foobar. The stored list begins and ends with |, so Split
                 ' also yields empty entries.
-                If (path.ToLower & "\") Like (rPath & "\*") Then
+                If (path.ToLower & "\").StartsWith(rPath & "\", StringComparison.Ordinal) Then
                     Return
                 End If
             Next
@@ -45,6 +45,7 @@ Module D2F_Services
 
             Dim dfiles As FileInfo()
             dfiles = entry.GetFiles
+            If dfiles Is Nothing Then Return
 
             ' Folders and files are counted before any filter is applied.
             scannedFolders += 1
@@ -331,6 +332,7 @@ Module D2F_Services
         For Each evf As String In kvpFiles.Value
             ' Paths deleted since the scan are skipped.
             If FileIO.FileSystem.FileExists(evf) Then
+                fs = Nothing
                 If My.Settings.full Then
                     fs = New FileStream(evf, FileMode.Open, FileAccess.Read, FileShare.Read, 8192)
                     md5PR.ComputeHash(fs)
@@ -353,6 +355,7 @@ Module D2F_Services
                     End If
                 End If
 
+                If fs Is Nothing Then Continue For
                 fs.Close()
                 sb = New StringBuilder()
                 byHash = miniFWHash
