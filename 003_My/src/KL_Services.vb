@@ -135,6 +135,9 @@ finish:
 
         ' Both lists are cleared together so allSBs and the panel controls stay in step.
         allSBs.Clear()
+        For ci = KLW.pKL.Controls.Count - 1 To 0 Step -1
+            KLW.pKL.Controls(ci).Dispose()
+        Next
         KLW.pKL.Controls.Clear()
 
         Dim i As Integer, sb As KL_StartBlock
@@ -208,7 +211,7 @@ finish:
 
         ChangeSBRes = False
 
-        If Not CheckResUsed(res) Then
+        If currentSB.Resource.ToLower.Trim = res.Trim.ToLower OrElse Not CheckResUsed(res) Then
             ' Only path and title change; the node name and shortcut stay, so currentSB must point
             ' to an existing block.
             xdKL("KL_DATA")(currentSB.NodeName).SetAttribute("path", res)
