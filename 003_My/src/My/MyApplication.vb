@@ -5,14 +5,18 @@ Namespace My
         ' Do some jobs in the background
         Private Sub Me_Startup(ByVal sender As Object, ByVal e As Microsoft.VisualBasic.ApplicationServices.StartupEventArgs) Handles Me.Startup
             On Error Resume Next
-            Dim tr As Object = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced").GetValue("Start_TrackDocs")
+            Dim advKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced")
+            Dim tr As Object = advKey.GetValue("Start_TrackDocs")
+            advKey.Close()
             If Not IsNothing(tr) Then
                 If CInt(tr) = 0 Then
                     If MsgBox(Nosa("turnon_recent_we"), 35) = vbYes Then
                         Microsoft.Win32.Registry.SetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", "Start_TrackDocs", 1, Microsoft.Win32.RegistryValueKind.DWord)
                     End If
                 End If
-                If CInt(Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced").GetValue("Start_TrackDocs")) = 0 Then MsgBox(Nosa("turn_recent_again_we"), 64)
+                advKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced")
+                If CInt(advKey.GetValue("Start_TrackDocs")) = 0 Then MsgBox(Nosa("turn_recent_again_we"), 64)
+                advKey.Close()
             End If
             Microsoft.Win32.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Policies\System", "EnableLinkedConnections", 1, Microsoft.Win32.RegistryValueKind.DWord)
             raData = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\TSS\"
