@@ -168,8 +168,8 @@ Public Class OPTW
                                 i = BRIROVO.Utility.TFile.GetFileIcon(p1, BRIROVO.Utility.TFile.IconSize.Small, False)
                                 If i IsNot Nothing Then
                                     il.Images.Add(i)
+                                    itm.ImageIndex = (il.Images.Count - 1)
                                 End If
-                                itm.ImageIndex = (il.Images.Count - 1)
                             Else
                                 itm.ImageIndex = 0
                             End If
