@@ -91,6 +91,7 @@ Public Class P_CustTheme
 				End Select
 			End With
 		End If
+		cd.Dispose()
 	End Sub
 
 	Private Sub LoadSettings()
