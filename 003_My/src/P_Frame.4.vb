@@ -86,6 +86,7 @@ Partial Public Class P_Frame
                     Case OPTW.pFS.Visible : o = OPTW.bFS
                     Case OPTW.pAM.Visible : o = OPTW.bAM
                     Case OPTW.pRA.Visible : o = OPTW.bRA
+                    Case Else : Continue For
                 End Select
                 o.BackColor = P_Declarer.theme("banner")
             End If
@@ -179,6 +180,7 @@ Partial Public Class P_Frame
             Dim tWC As New Net.WebClient
             Dim dls As String = String.Empty
             dls = tWC.DownloadString(My.Settings.u_news)
+            tWC.Dispose()
             ' The reply is split on "|||": "Text|||x" gives Text "Text" and Tag "x". Without a
             ' separator, index 1 fails. Outside Debug only the Tag line is skipped, so the label
             ' still becomes visible with its old Tag.
