@@ -408,7 +408,9 @@ Partial Public Class P_Main
                 Registry.SetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Run", "WinExt", startPath & "\WinExt.exe", RegistryValueKind.String)
             Else
                 ' DeleteValue with False does not throw when the value is already absent.
-                Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True).DeleteValue("WinExt", False)
+                Dim runKey As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
+                runKey.DeleteValue("WinExt", False)
+                runKey.Close()
             End If
 
             ' "N" is normal start, "T" is tray; the loader treats anything but "N" as tray.
