@@ -293,11 +293,11 @@ skr:            For idx As Integer = lbOPTD2FExclude.Items.Count - 1 To 0 Step -
                 ' RemoveAt does not shift entries it has not reached yet.
                 For ad As Integer = ai To 1 Step -1
                     agnm = FS_Services.FSGetResFullPath(lbFSRight.Items.Item(ad).ToString).Trim.ToLower
-                    If agnm Like e.Node.Name.ToLower & "\*" Then
+                    If agnm.StartsWith(e.Node.Name.ToLower & "\", StringComparison.Ordinal) Then
                         ' An entry shown as zero bytes subtracts 0 without touching the disk.
                         ' Otherwise its size is read again from the file system, not taken from
                         ' the list text.
-                        If lbFSRight.Items.Item(ad).ToString Like "*0" & P_Services.Nosa("byte") Then
+                        If lbFSRight.Items.Item(ad).ToString Like "* 0" & P_Services.Nosa("byte") Then
                             ah = 0
                         Else
                             If FileSystem.FileExists(agnm) Then
