@@ -232,10 +232,9 @@ Public Partial Class P_Main
                         ' Each file gets its own image appended at the end of the list; a file
                         ' with no icon is not added.
                         Dim icon As Icon = GetSmallIcon(manualAdd)
-                        If Not icon Is Nothing Then
-                            ilBOTarget.Images.Add(icon)
-                            tlvBOTarget.TopItem = tlvBOTarget.Items.Add(manualAdd, ilBOTarget.Images.Count - 1)
-                        End If
+                        If icon Is Nothing Then Return
+                        ilBOTarget.Images.Add(icon)
+                        tlvBOTarget.TopItem = tlvBOTarget.Items.Add(manualAdd, ilBOTarget.Images.Count - 1)
                     End If
                     tlvBOTarget.TopItem.Selected = True
                     tlvBOTarget.Select()
