@@ -140,9 +140,10 @@ Partial Public Class P_Main
                 For i As Integer = lastIdx To 1 Step -1
                     If lbFSRight.GetSelected(i) Then
                         itemPath = FSGetResFullPath(lbFSRight.Items(i).ToString).Trim
+                        itemSize = 0
                         ' Items labelled with a zero size are counted as 0 without touching the
                         ' disk.
-                        If lbFSRight.Items(i).ToString Like "*0" & Nosa("byte") Then
+                        If lbFSRight.Items(i).ToString Like "* 0" & Nosa("byte") Then
                             itemSize = 0
                         ElseIf FileIO.FileSystem.FileExists(itemPath) Then
                             itemSize = CLng(New FileSystemObject().GetFile(itemPath).Size)
@@ -158,7 +159,7 @@ Partial Public Class P_Main
                                 Dim tagParts() As String = lbFSRight.Tag.ToString.Split("|"c)
                                 If FileIO.FileSystem.FileExists(itemPath) Then
                                     lbFSRight.Tag = (CInt(tagParts(0)) - 1).ToString & "|" & (CLng(tagParts(1)) - itemSize).ToString & "|" & tagParts(2) & "|" & tagParts(3)
-                                Else
+                                ElseIf FileIO.FileSystem.DirectoryExists(itemPath) Then
                                     lbFSRight.Tag = tagParts(0) & "|" & tagParts(1) & "|" & (CInt(tagParts(2)) - 1).ToString & "|" & (CLng(tagParts(3)) - itemSize).ToString
                                 End If
                             End If
