@@ -31,7 +31,7 @@ Partial Public Class P_Main
             End If
             ' The row's Tag is a dictionary of fields. "location" starts with a four-character
             ' type prefix.
-            itemCurrent = lvResult.SelectedItems.Item(0).Tag
+            If lvResult.SelectedItems.Count > 0 Then itemCurrent = lvResult.SelectedItems.Item(0).Tag
         End If
 
         Select Case DirectCast(sender, Control).Name
