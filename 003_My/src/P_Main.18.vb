@@ -33,6 +33,7 @@ Partial Public Class P_Main
             ' colour are unticked and skipped, so only pending tweaks are written.
             If Not lvi.SubItems(2).ForeColor = Color.FromArgb(243, 82, 37) Then lvi.Checked = False : Continue Do
             dic = CType(lvi.Tag, Dictionary(Of String, String))
+            Err.Clear()
             RV = dic("reg_values").Split("*"c)
             For Each KV As String In RV
                 RVV = KV.Split("|"c)
@@ -41,6 +42,7 @@ Partial Public Class P_Main
                 ' "SZ" writes a string and any other type writes a DWord.
                 Microsoft.Win32.Registry.SetValue(RVV(0), RVV(1), RVV(2), IIf(RVV(4) = "SZ", Microsoft.Win32.RegistryValueKind.String, Microsoft.Win32.RegistryValueKind.DWord))
             Next
+            If Err.Number <> 0 Then Err.Clear() : Continue Do
             lvi.SubItems(2).Text = Nosa("yes") : dic("current.lang") = "yes"
             lvi.Checked = False : lvi.SubItems(2).ForeColor = Color.FromArgb(0, 174, 29) : Application.DoEvents() : num += 1
         Loop
@@ -70,6 +72,7 @@ Partial Public Class P_Main
         Dim lvi As ListViewItem
         Do While iter.MoveNext
             lvi = CType(iter.Current, ListViewItem) : dic = CType(lvi.Tag, Dictionary(Of String, String))
+            Dim diff As Boolean = False
             RV = dic("reg_values").Split("*"c)
             For Each KV As String In RV
                 RVV = KV.Split("|"c)
@@ -85,12 +88,13 @@ Partial Public Class P_Main
                 Else
                     Microsoft.Win32.Registry.SetValue(RVV(0), RVV(1), RVV(3), IIf(RVV(4) = "SZ", Microsoft.Win32.RegistryValueKind.String, Microsoft.Win32.RegistryValueKind.DWord))
                 End If
-                ' At the first entry whose tweaked and original values differ, the item is marked
-                ' "no" and its remaining entries are not processed. The item also stays ticked.
+                ' When an entry's tweaked and original values differ, the item is marked
+                ' "no" and its remaining entries are still processed. The item also stays ticked.
                 If Not RVV(2) = RVV(3) Then
-                    lvi.SubItems(2).Text = Nosa("no") : dic("current.lang") = "no" : lvi.SubItems(2).ForeColor = Color.FromArgb(243, 82, 37) : GoTo G1
+                    lvi.SubItems(2).Text = Nosa("no") : dic("current.lang") = "no" : lvi.SubItems(2).ForeColor = Color.FromArgb(243, 82, 37) : diff = True
                 End If
             Next
+            If diff Then GoTo G1
             ' This is reached only when every entry's tweaked value equals its original.
             lvi.SubItems(2).Text = Nosa("yes") : dic("current.lang") = "yes" : lvi.Checked = False : lvi.SubItems(2).ForeColor = Color.FromArgb(0, 174, 29)
 G1:         Application.DoEvents()
@@ -110,7 +114,11 @@ G1:         Application.DoEvents()
         If MsgBox(Nosa("confirm_reg_restore") & vbCrLf & IO.Path.GetFileName(FN.FileName), MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel) <> MsgBoxResult.Yes Then Exit Sub
         ' The quotes keep file paths with spaces intact, and /s makes regedit import without
         ' asking.
-        bCLRegRestore.Tag = "R" : WaitPrompt(Nosa("restoring_reg"), Me, lProgress) : Shell("regedit /s """ & FN.FileName & """", AppWinStyle.Hide) : AfterPrompt(Me, lProgress) : MsgBox(Nosa("reg_restore_succ") & vbCrLf & IO.Path.GetFileName(FN.FileName), MsgBoxStyle.Information) : bCLRegRestore.Tag = "F"
+        bCLRegRestore.Tag = "R" : WaitPrompt(Nosa("restoring_reg"), Me, lProgress) : Err.Clear() : Shell("regedit /s """ & FN.FileName & """", AppWinStyle.Hide, True)
+        Dim failed As Boolean = Err.Number <> 0
+        AfterPrompt(Me, lProgress)
+        If Not failed Then MsgBox(Nosa("reg_restore_succ") & vbCrLf & IO.Path.GetFileName(FN.FileName), MsgBoxStyle.Information)
+        bCLRegRestore.Tag = "F"
     End Sub
 
     '次要计时
