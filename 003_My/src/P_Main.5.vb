@@ -745,7 +745,7 @@ Partial Public Class P_Main
                 ' If LOCALAPPDATA is unset, the path becomes "\Packages", rooted at the current
                 ' drive.
                 dInfo = New IO.DirectoryInfo(Environment.GetEnvironmentVariable("LOCALAPPDATA") & "\Packages")
-                dirInfos = dInfo.GetDirectories
+                If dInfo.Exists Then dirInfos = dInfo.GetDirectories Else dirInfos = New IO.DirectoryInfo() {}
                 For Each dir As IO.DirectoryInfo In dirInfos
                     ' Both sides are lowercased, so the match ignores case whatever Option Compare
                     ' is in force. "_" is literal in Like: "Microsoft.MicrosoftEdge_abc" matches,
