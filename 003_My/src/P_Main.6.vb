@@ -128,24 +128,24 @@ Partial Public Class P_Main
         ' The "all" boxes are cleared before the single boxes are set. Clearing them afterwards
         ' would uncheck every box just set to True.
         cbSA.Checked = False
+        cbSS.Checked = False
+        cbST.Checked = False
+        cbSE.Checked = False
         cbSG.Checked = True
         cbSH.Checked = True
         cbSL.Checked = True
         cbSM.Checked = True
-        cbSS.Checked = False
-        cbST.Checked = False
-        cbSE.Checked = False
         cbTA.Checked = False
+        cbTExt.Checked = False
+        cbTNoExt.Checked = False
+        cbTS.Checked = False
+        cbTE.Checked = False
         cbTAu.Checked = True
         cbTV.Checked = True
         cbTD.Checked = True
         cbTI.Checked = True
         cbTAp.Checked = True
         cbTC.Checked = True
-        cbTExt.Checked = False
-        cbTNoExt.Checked = False
-        cbTS.Checked = False
-        cbTE.Checked = False
     End Sub
 
     Private Sub Editor_GotFocus(ByVal sender As System.Object, ByVal e As EventArgs) Handles tbTS.GotFocus, tbTE.GotFocus
