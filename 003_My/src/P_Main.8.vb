@@ -71,7 +71,7 @@ Partial Class P_Main
                                     ' start with "." so a user-entered extension list survives the
                                     ' switch.
                                     If InStrings(ccc.Name, "tbTS", "tbTE") Then
-                                        If ccc.Text.Substring(0, 1) <> "." Then ccc.Text = Nosa(ccc.AccessibleDescription)
+                                        If Not ccc.Text.StartsWith(".", StringComparison.Ordinal) Then ccc.Text = Nosa(ccc.AccessibleDescription)
                                     Else
                                         ccc.Text = Nosa(ccc.AccessibleDescription)
                                     End If
