@@ -722,6 +722,7 @@ ReSelect:
                 ' value name must match the one written here and in InitSettings.
                 Dim regkey As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
                 regkey.DeleteValue("WinExt", False)
+                regkey.Close()
             End If
             .start_pos = IIf(OPTW.rbPNormal.Checked, "N", "T").ToString
 
