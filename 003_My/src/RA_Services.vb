@@ -632,7 +632,9 @@ Module RA_Services
                     ElseIf li.Name.ToLower Like "*.exe" Then
                         ' For .exe entries the shortcut value names a value under the MuiCache
                         ' key, and that value is deleted.
-                        Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Classes\Local Settings\Software\Microsoft\Windows\Shell\MuiCache", True).DeleteValue(raInfo("shortcut"))
+                        Using muiKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Classes\Local Settings\Software\Microsoft\Windows\Shell\MuiCache", True)
+                            muiKey.DeleteValue(raInfo("shortcut"))
+                        End Using
                         raAllItems.Remove(li)
                         .tlv.Items.Remove(li)
                     Else
@@ -735,7 +737,7 @@ Module RA_Services
                 End If
 
                 li.Text = itemText
-                li.ImageIndex = RAW.il.Images.Count - 1
+                If ricon IsNot Nothing Then li.ImageIndex = RAW.il.Images.Count - 1
                 li.SubItems("path").Text = rFile.ParentFolder.Path
                 li.SubItems("times").Text = xeRA.GetAttribute("times")
                 li.SubItems("type").Text = rFile.Type
@@ -833,10 +835,12 @@ Module RA_Services
 
                 Dim li As ListViewItem = RAW.tlv.Items(fullPath.ToLower)
 
-                AfterAddedOrLoaded(li)
+                If li IsNot Nothing Then
+                    AfterAddedOrLoaded(li)
 
-                li.Selected = True
-                RAW.tlv.TopItem = li
+                    li.Selected = True
+                    RAW.tlv.TopItem = li
+                End If
 
             End If
 
