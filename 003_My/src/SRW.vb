@@ -140,9 +140,15 @@ Public Class SRW
 
                 ' Looks up by the old name still in cbSettings, so the combo item is renamed only
                 ' after the file is saved.
-                FindSettingNode(cbSettings.Text).Attributes("name").Value = input
+                Dim renamed As System.Xml.XmlNode = FindSettingNode(cbSettings.Text)
+                renamed.Attributes("name").Value = input
 
+                Err.Clear()
                 xdSR.Save(srData)
+                If Err.Number <> 0 Then
+                    renamed.Attributes("name").Value = cbSettings.Text
+                    Exit Sub
+                End If
 
                 cbSettings.Items(cbSettings.SelectedIndex) = input
 
