@@ -45,7 +45,7 @@ Module SR_Services
 					' like C:\database.
 					If Not targetSubPath.Substring(targetSubPath.Length - 1) = Path.DirectorySeparatorChar Then targetSubPath += Path.DirectorySeparatorChar
 					' A target inside a source would be copied into itself.
-					If .tbTarget.Text.Trim.ToLower Like targetSubPath & "*" Then
+					If (.tbTarget.Text.Trim.ToLower & Path.DirectorySeparatorChar) Like targetSubPath & "*" Then
 						MsgBox(Nosa("target_sub") & vbCrLf & targetSubPath, MsgBoxStyle.Information) : Exit Function
 					End If
 				Next
@@ -191,7 +191,7 @@ Module SR_Services
 			Dim sourcePath As String = String.Empty
 			For Each ele As Object In .lbSource.Items
 				' Each source has its own Try, so one failing source does not stop the rest, and
-				' its error is not reported.
+				' its error is reported with the source path.
 				Try
 					sourcePath = ele.ToString
 					If FileIO.FileSystem.FileExists(sourcePath) Then
@@ -224,6 +224,7 @@ Module SR_Services
 						End If
 					End If
 				Catch ex As Exception
+					MsgBox(Nosa("inter_err") & ex.Message & vbCrLf & sourcePath, MsgBoxStyle.Exclamation)
 				End Try
 			Next
 			AfterPrompt(My.Forms.P_Frame, My.Forms.P_Frame.lProgress)
