@@ -22,12 +22,16 @@ Module TO_Services
             Dim fileIcon As Icon = TFile.GetFileIcon(fullPath, BRIROVO.Utility.TFile.IconSize.Small, False)
             Dim name As String = String.Empty
 
-            If Not fileIcon Is Nothing Then .il.Images.Add(fileIcon)
+            Dim imageIndex As Integer = -1
+            If Not fileIcon Is Nothing Then
+                .il.Images.Add(fileIcon)
+                imageIndex = .il.Images.Count - 1
+            End If
             name = FileVersionInfo.GetVersionInfo(fullPath).ProductName
             ' A blank product name falls back to the file name without extension.
-            If name.Trim.Length < 1 Then name = Path.GetFileNameWithoutExtension(fullPath)
+            If name Is Nothing OrElse name.Trim.Length < 1 Then name = Path.GetFileNameWithoutExtension(fullPath)
 
-            Dim lvi As ListViewItem = .tlv.Items.Add(name, .il.Images.Count - 1)
+            Dim lvi As ListViewItem = .tlv.Items.Add(name, imageIndex)
             lvi.ToolTipText = fullPath
         End With
     End Sub
