@@ -76,7 +76,7 @@ Public Class TO_TFC
         Dim _TEXT As String = String.Empty
 
         Dim _ERROR As String = String.Empty
-        TProcess.GetExternalOutput(startPath & "\to-tfc\tail", "-10 " & cbFile.Text, _TEXT, _ERROR)
+        TProcess.GetExternalOutput(startPath & "\to-tfc\tail", "-10 """ & cbFile.Text & """", _TEXT, _ERROR)
         If _ERROR.Length > 0 Then
             tbTrace.Text = _ERROR
             RestoreStatus()
@@ -85,9 +85,9 @@ Public Class TO_TFC
         tbTrace.Text = _TEXT
 
 
-        ' History is one "|"-joined string. The check is a case-insensitive substring test on that
-        ' whole string.
-        If (Not My.Settings.to_tfc_his.ToLower.Contains(cbFile.Text.ToLower.Trim)) Then
+        ' History is one "|"-joined string. The check is a case-insensitive comparison with each
+        ' entry of that string.
+        If (Not ("|" & My.Settings.to_tfc_his.ToLower & "|").Contains("|" & cbFile.Text.ToLower.Trim & "|")) Then
             My.Settings.to_tfc_his &= "|" & cbFile.Text.Trim
             My.Settings.Save()
             cbFile.Items.Add(cbFile.Text.Trim)
@@ -100,7 +100,7 @@ Public Class TO_TFC
 
             _EO = _TEXT
 
-            TProcess.GetExternalOutput(startPath & "\to-tfc\tail", "-10 " & cbFile.Text, _TEXT, _ERROR)
+            TProcess.GetExternalOutput(startPath & "\to-tfc\tail", "-10 """ & cbFile.Text & """", _TEXT, _ERROR)
             ' The whole ten-line output is compared, so any change in those lines counts as new
             ' output.
             If _TEXT <> _EO Then
