@@ -210,10 +210,9 @@ Partial Public Class P_Main
                         Dim isAllExcluded As Boolean = True
                         For Each t As String In tmp
                             If t.Length > 0 Then
-                                ' This is a substring test, so any existing exclusion that starts
-                                ' with a drive root, such as "c:\temp", counts as covering that
-                                ' drive.
-                                If tmpExclude.ToLower.Contains(t.ToLower) = False Then
+                                ' Only an exclusion of the drive root itself covers that drive;
+                                ' "c:\temp" does not cover "c:\".
+                                If tmpExclude.ToLower.Contains("|" & t.ToLower & "|") = False Then
                                     isAllExcluded = False
                                     Exit For
                                 End If
