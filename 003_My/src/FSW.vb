@@ -207,9 +207,9 @@ Public Class FSW
                     r = FSGetResFullPath(lbRight.Items.Item(i).ToString).Trim.ToLower
                     ' A newly ticked folder replaces any entries inside it and takes their counts
                     ' and bytes off the totals.
-                    If r Like e.Node.Name.ToLower & IO.Path.DirectorySeparatorChar & "*" Then
+                    If r.StartsWith(e.Node.Name.ToLower & IO.Path.DirectorySeparatorChar, StringComparison.Ordinal) Then
                         ' An entry shown as zero bytes counts as 0 without reading the disk.
-                        If lbRight.Items.Item(i).ToString Like "*0" & Nosa("byte") Then
+                        If lbRight.Items.Item(i).ToString Like "* 0" & Nosa("byte") Then
                             s = 0
                         ElseIf My.Computer.FileSystem.FileExists(r) Then
                             s = CLng(New IWshRuntimeLibrary.FileSystemObject().GetFile(r).Size)
@@ -231,7 +231,7 @@ Public Class FSW
                 Loop : i = lbRight.Items.Count - 1
                 ' The tick is refused if a folder that contains this one is already listed.
                 Do Until i < 1
-                    If e.Node.Name.ToLower Like FSGetResFullPath(lbRight.Items.Item(i).ToString).Trim.ToLower & IO.Path.DirectorySeparatorChar & "*" Then
+                    If e.Node.Name.ToLower.StartsWith(FSGetResFullPath(lbRight.Items.Item(i).ToString).Trim.ToLower & IO.Path.DirectorySeparatorChar, StringComparison.Ordinal) Then
                         e.Node.Checked = False : MsgBox(Nosa("check_again"), MsgBoxStyle.Information) : Exit Sub
                     End If : i -= 1
                 Loop
@@ -240,7 +240,7 @@ Public Class FSW
             If My.Computer.FileSystem.FileExists(e.Node.Name) Then
                 i = lbRight.Items.Count - 1
                 Do Until i < 1
-                    If e.Node.Name.ToLower Like FSGetResFullPath(lbRight.Items.Item(i).ToString).Trim.ToLower & IO.Path.DirectorySeparatorChar & "*" Then
+                    If e.Node.Name.ToLower.StartsWith(FSGetResFullPath(lbRight.Items.Item(i).ToString).Trim.ToLower & IO.Path.DirectorySeparatorChar, StringComparison.Ordinal) Then
                         e.Node.Checked = False : MsgBox(Nosa("check_again"), MsgBoxStyle.Information) : Exit Sub
                     End If : i -= 1
                 Loop

@@ -95,7 +95,8 @@ Partial Public Class P_Frame
                     For i As Integer = .Items.Count - 1 To 1 Step -1
                         If .GetSelected(i) Then
                             itemPath = FSGetResFullPath(.Items(i).ToString).Trim
-                            If .Items(i).ToString Like "*0" & Nosa("byte") Then
+                            itemSize = 0
+                            If .Items(i).ToString Like "* 0" & Nosa("byte") Then
                                 itemSize = 0
                             ElseIf FileIO.FileSystem.FileExists(itemPath) Then
                                 itemSize = CLng(New IWshRuntimeLibrary.FileSystemObject().GetFile(itemPath).Size)
@@ -106,7 +107,7 @@ Partial Public Class P_Frame
                                 Dim tagParts() As String = .Tag.ToString.Split("|"c)
                                 If FileIO.FileSystem.FileExists(itemPath) Then
                                     .Tag = (CInt(tagParts(0)) - 1).ToString & "|" & (CLng(tagParts(1)) - itemSize).ToString & "|" & tagParts(2) & "|" & tagParts(3)
-                                Else
+                                ElseIf FileIO.FileSystem.DirectoryExists(itemPath) Then
                                     .Tag = tagParts(0) & "|" & tagParts(1) & "|" & (CInt(tagParts(2)) - 1).ToString & "|" & (CLng(tagParts(3)) - itemSize).ToString
                                 End If
                             End If

@@ -335,7 +335,7 @@ skr:            For idx As Integer = lbOPTD2FExclude.Items.Count - 1 To 0 Step -
                 For ae As Integer = ai To 1 Step -1
                     ' If a folder above this one is already listed, the check is undone. For
                     ' example, with C:\a listed, checking C:\a\b is refused.
-                    If e.Node.Name.ToLower Like FS_Services.FSGetResFullPath(lbFSRight.Items.Item(ae).ToString).Trim.ToLower & "\*" Then
+                    If e.Node.Name.ToLower.StartsWith(FS_Services.FSGetResFullPath(lbFSRight.Items.Item(ae).ToString).Trim.ToLower & "\", StringComparison.Ordinal) Then
                         ' Clearing Checked here raises AfterCheck again with the node unchecked.
                         ' That pass looks for an exact listing of this node, which is not in the
                         ' list.
@@ -348,7 +348,7 @@ skr:            For idx As Integer = lbOPTD2FExclude.Items.Count - 1 To 0 Step -
             If FileSystem.FileExists(e.Node.Name) Then
                 ai = lbFSRight.Items.Count - 1
                 For af As Integer = ai To 1 Step -1
-                    If e.Node.Name.ToLower Like FS_Services.FSGetResFullPath(lbFSRight.Items.Item(af).ToString()).Trim.ToLower & "\*" Then
+                    If e.Node.Name.ToLower.StartsWith(FS_Services.FSGetResFullPath(lbFSRight.Items.Item(af).ToString()).Trim.ToLower & "\", StringComparison.Ordinal) Then
                         e.Node.Checked = False
                         MsgBox(P_Services.Nosa("check_again"), MsgBoxStyle.Information)
                         Exit Sub
