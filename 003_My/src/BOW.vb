@@ -303,10 +303,9 @@ SkipAdd:
                         tlvTarget.TopItem = tlvTarget.Items.Add(s, 0)
                     Else
                         Dim icon As System.Drawing.Icon = GetFileIcon(s, IconSize.Small, False)
-                        If icon IsNot Nothing Then
-                            ilTarget.Images.Add(icon)
-                            tlvTarget.TopItem = tlvTarget.Items.Add(s, ilTarget.Images.Count - 1)
-                        End If
+                        If icon Is Nothing Then Exit Sub
+                        ilTarget.Images.Add(icon)
+                        tlvTarget.TopItem = tlvTarget.Items.Add(s, ilTarget.Images.Count - 1)
                     End If
                     tlvTarget.TopItem.Selected = True
                     tlvTarget.Select()
