@@ -140,7 +140,11 @@ Public Class CLW
         FN.Filter = Nosa("reg_files") : FN.Multiselect = False : FN.InitialDirectory = clRegRestore : FN.ShowDialog() : If FN.FileName.Length < 1 Then Exit Sub
         If MsgBox(Nosa("confirm_reg_restore") & vbCrLf & IO.Path.GetFileName(FN.FileName), MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel) <> MsgBoxResult.Yes Then Exit Sub
         ' /s makes regedit import without asking; the quotes keep paths with spaces intact.
-        bRegRestore.Tag = "R" : WaitPrompt(Nosa("restoring_reg"), P_Frame, P_Frame.lProgress) : Shell("regedit /s """ & FN.FileName & """", AppWinStyle.Hide, True) : AfterPrompt(P_Frame, P_Frame.lProgress) : MsgBox(Nosa("reg_restore_succ") & vbCrLf & IO.Path.GetFileName(FN.FileName), MsgBoxStyle.Information) : bRegRestore.Tag = "F"
+        bRegRestore.Tag = "R" : WaitPrompt(Nosa("restoring_reg"), P_Frame, P_Frame.lProgress) : Err.Clear() : Shell("regedit /s """ & FN.FileName & """", AppWinStyle.Hide, True)
+        Dim failed As Boolean = Err.Number <> 0
+        AfterPrompt(P_Frame, P_Frame.lProgress)
+        If Not failed Then MsgBox(Nosa("reg_restore_succ") & vbCrLf & IO.Path.GetFileName(FN.FileName), MsgBoxStyle.Information)
+        bRegRestore.Tag = "F"
     End Sub
     Private Sub ll_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles llOpenLoc.LinkClicked, llRecom.LinkClicked, llPro.LinkClicked, llNone.LinkClicked, llAll.LinkClicked, llExport.LinkClicked
         If Not startPath Like "*Debug" Then On Error Resume Next
@@ -152,7 +156,7 @@ Public Class CLW
         If General.InStrings(cc.Name, {"llOpenLoc", "llPro", "llExport"}) Then
             If lvResult.Items.Count < 1 Then MsgBox(Nosa("no_data"), MsgBoxStyle.Information) : Exit Sub
             If lvResult.SelectedItems.Count < 1 AndAlso Not cc.Name = "llExport" Then MsgBox(Nosa("sel_item"), MsgBoxStyle.Information) : Exit Sub
-            itemCurrent = lvResult.SelectedItems.Item(0).Tag
+            If lvResult.SelectedItems.Count > 0 Then itemCurrent = lvResult.SelectedItems.Item(0).Tag
         End If
         Select Case cc.Name
             Case "llExport"
