@@ -90,13 +90,18 @@ Public Class OPW
             ' else is unchecked and skipped, so only items found by an analysis get written.
             If lvi.SubItems(2).ForeColor <> Drawing.Color.FromArgb(243, 82, 37) Then lvi.Checked = False : Continue For
             strDic = lvi.Tag
+            Err.Clear()
             For Each strV2 As String In strDic("reg_values").Split("*"c)
                 strV = strV2.Split("|"c) : Microsoft.Win32.Registry.SetValue(strV(0), strV(1), strV(2), CType(IIf(strV(4) = "SZ", Microsoft.Win32.RegistryValueKind.String, Microsoft.Win32.RegistryValueKind.DWord), Microsoft.Win32.RegistryValueKind))
             Next
-            lvi.SubItems(2).Text = Nosa("yes") : strDic("current.lang") = "yes" : lvi.Checked = False : lvi.SubItems(2).ForeColor = Drawing.Color.FromArgb(0, 174, 29) : System.Windows.Forms.Application.DoEvents()
+            ' An item whose write failed stays pending and is not counted.
+            If Err.Number = 0 Then
+                lvi.SubItems(2).Text = Nosa("yes") : strDic("current.lang") = "yes" : lvi.Checked = False : lvi.SubItems(2).ForeColor = Drawing.Color.FromArgb(0, 174, 29) : System.Windows.Forms.Application.DoEvents()
+                strWC += 1
+            End If
             ' With the free licence the loop stops after one item, even after the warning above
             ' was declined.
-            strWC += 1 : If licenseType.Length < 2 Then Exit For
+            If licenseType.Length < 2 Then Exit For
         Next
         tlv.EndUpdate() : lSum.Text = Nosa("optimized") & Format(strWC, "#,0") & " " & Nosa("issues") & " - " & Nosa("spent2") & "" & GetTimeWithUnit(DateDiff(DateInterval.Second, iNow, Now)) : lSum.Tag = "O" & "|" & strWC & "|" & DateDiff(DateInterval.Second, iNow, Now) : lSum.ForeColor = Drawing.Color.FromArgb(0, 174, 29)
         OPDone(bOptimize)
