@@ -706,7 +706,7 @@ Partial Public Class P_Frame
             ' edge folder
             ffRoamPathDI = New DirectoryInfo(Environment.GetEnvironmentVariable("LOCALAPPDATA") & "\Packages")
             ' Reuses the same DirectoryInfo variable for the per-user Packages folder.
-            For Each dData In ffRoamPathDI.GetDirectories
+            For Each dData In If(ffRoamPathDI.Exists, ffRoamPathDI.GetDirectories, New DirectoryInfo() {})
                 ' Both sides are lowercased, so the match ignores case whatever the module's
                 ' Option Compare setting is. The "*" matches any package suffix. Only the first
                 ' matching folder is kept.
