@@ -1008,7 +1008,7 @@ ReSelect:
                     If Not ic.AccessibleDescription Is Nothing AndAlso ic.AccessibleDescription.Length > 0 Then
                         ' tbTS and tbTE keep their text when it starts with "." (an extension list
                         ' already entered) and only receive the translated hint otherwise.
-                        If General.InStrings(ic.Name, {"tbTS", "tbTE"}) AndAlso ic.Text.Substring(0, 1) <> "." Then
+                        If General.InStrings(ic.Name, {"tbTS", "tbTE"}) AndAlso Not ic.Text.StartsWith(".", StringComparison.Ordinal) Then
                             ic.Text = Nosa(ic.AccessibleDescription)
                         ElseIf Not General.InStrings(ic.Name, {"tbTS", "tbTE"}) Then
                             ic.Text = Nosa(ic.AccessibleDescription)
