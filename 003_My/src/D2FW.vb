@@ -163,24 +163,24 @@ Public Class D2FW
         cbCD.Checked = True
         cbNetwork.Checked = True
         cbSA.Checked = False
+        cbSS.Checked = False
+        cbST.Checked = False
+        cbSE.Checked = False
         cbSG.Checked = True
         cbSH.Checked = True
         cbSL.Checked = True
         cbSM.Checked = True
-        cbSS.Checked = False
-        cbST.Checked = False
-        cbSE.Checked = False
         cbTA.Checked = False
+        cbTExt.Checked = False
+        cbTNoExt.Checked = False
+        cbTS.Checked = False
+        cbTE.Checked = False
         cbTAu.Checked = True
         cbTV.Checked = True
         cbTD.Checked = True
         cbTI.Checked = True
         cbTAp.Checked = True
         cbTC.Checked = True
-        cbTExt.Checked = False
-        cbTNoExt.Checked = False
-        cbTS.Checked = False
-        cbTE.Checked = False
     End Sub
 
     'Sub - Find Duplicated Files
