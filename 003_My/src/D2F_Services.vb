@@ -701,6 +701,11 @@ Module D2F_Services
             .Save()
         End With
 
+        If Err.Number <> 0 Then
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+            Exit Sub
+        End If
+
         MsgBox(Nosa("save_succ"), MsgBoxStyle.Information)
     End Sub
 

@@ -444,6 +444,10 @@ Lbl:    Return Nothing
                 End If
             End If
         End With
+        If Err.Number <> 0 Then
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+            Exit Sub
+        End If
         MsgBox(P_Services.Nosa("save_succ"), MsgBoxStyle.Information)
     End Sub
 

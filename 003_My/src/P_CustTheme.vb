@@ -123,6 +123,10 @@ Public Class P_CustTheme
 				lTitleColor.BackColor.ToArgb.ToString
 			.theme = "cust"
 			.Save()
+			If Err.Number <> 0 Then
+				MsgBox(Err.Description, MsgBoxStyle.Critical)
+				Exit Sub
+			End If
 			MsgBox(Nosa("save_succ"), MsgBoxStyle.Information)
 			Me.Close()
 		End With

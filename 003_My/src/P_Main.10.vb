@@ -257,6 +257,11 @@ Partial Public Class P_Main
 
         End With
 
+        If Err.Number <> 0 Then
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+            Exit Sub
+        End If
+
         MsgBox(Nosa("save_succ"), MsgBoxStyle.Information)
     End Sub
 
@@ -350,6 +355,11 @@ Partial Public Class P_Main
 
         End With
 
+        If Err.Number <> 0 Then
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+            Exit Sub
+        End If
+
         MsgBox(Nosa("save_succ"), MsgBoxStyle.Information)
     End Sub
 
@@ -391,6 +401,11 @@ Partial Public Class P_Main
             End If
 
         End With
+
+        If Err.Number <> 0 Then
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+            Exit Sub
+        End If
 
         MsgBox(Nosa("save_succ"), MsgBoxStyle.Information)
     End Sub
@@ -437,6 +452,11 @@ Partial Public Class P_Main
             .Save()
 
         End With
+
+        If Err.Number <> 0 Then
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+            Exit Sub
+        End If
 
         MsgBox(Nosa("save_succ"), MsgBoxStyle.Information)
     End Sub

@@ -763,6 +763,10 @@ ReSelect:
 
             .Save()
         End With
+        If Err.Number <> 0 Then
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+            Exit Sub
+        End If
         MsgBox(Nosa("save_succ"), MsgBoxStyle.Information)
     End Sub
     ''' <summary>
