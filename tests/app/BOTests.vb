@@ -77,6 +77,8 @@ Public Class BOTests
         File.WriteAllText(f, "a")
         Global.My.MyProject.Forms.BOW.tlvTarget.Items.Clear()
         Global.My.MyProject.Forms.BOW.tlvTarget.Items.Add(f)
+        ' The first template's entry is also the tail of the second's; only the first is rewritten.
+        Global.My.Settings.bo_rename_temps = "|T:*_#:1:NO|MyT:*_#:1:NO|"
         Dim renamer As BO_Renamer = Global.My.MyProject.Forms.BO_Renamer
         ' Once the renamer shows, the pattern is typed and OK clicked; the question and the notice that follow are answered Yes and OK.
         Dim typed As Boolean = False
@@ -86,6 +88,7 @@ Public Class BOTests
             BORenameResources(f)
         End Using
         Assert.Equal(Path.Combine(dir, "DOC_1.txt"), Global.My.MyProject.Forms.BOW.tlvTarget.Items(0).Text)
+        Assert.Equal("|T:DOC_#:1:NO|MyT:*_#:1:NO|", Global.My.Settings.bo_rename_temps)
         Directory.Delete(dir, True)
     End Sub
 End Class

@@ -49,6 +49,24 @@ Public Class CleanerTests
     End Sub
 
     <Fact>
+    Public Sub LogScanListsOnlyTheListedTypes()
+        Dim root As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "cl-" & Guid.NewGuid.ToString("N"))).FullName
+        File.WriteAllText(Path.Combine(root, "a.log"), "")
+        File.WriteAllText(Path.Combine(root, "b.lo"), "")
+        Dim oldRoot As String = Environment.GetEnvironmentVariable("SystemRoot")
+        Environment.SetEnvironmentVariable("SystemRoot", root)
+        With Cleaner()
+            .rbSys.Checked = True
+            .tvSys.Nodes.Clear()
+            .tvSys.Nodes.Add("sys.wlf", "sys.wlf").Checked = True
+            .bScan.PerformClick()
+            Environment.SetEnvironmentVariable("SystemRoot", oldRoot)
+            Assert.Equal({Path.Combine(root, "a.log")}, .tlvSys.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(1).Text))
+        End With
+        Directory.Delete(root, True)
+    End Sub
+
+    <Fact>
     Public Sub FreeEditionCleansNineIssuesAtATime()
         Dim temp As String = ScanTemp(11)
         Using ModulesTests.AnswerDialogs("", "No")

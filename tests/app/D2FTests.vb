@@ -66,6 +66,15 @@ Public Class D2FTests
         D2F_Declarer.scannedResult.Clear()
         D2F_Services.ScanFiles(root, False)
         Assert.Equal({500000L}, D2F_Declarer.scannedResult.Keys)
+        ' An excluded folder is skipped even when its name holds a pattern character such as #.
+        Directory.CreateDirectory(Path.Combine(root, "c#1"))
+        File.WriteAllBytes(Path.Combine(root, "c#1", "m"), New Byte(499999) {})
+        Dim oldExclude As String = Global.My.Settings.exclude
+        Global.My.Settings.exclude = "|" & Path.Combine(root, "c#1") & "|"
+        D2F_Declarer.scannedResult.Clear()
+        D2F_Services.ScanFiles(root, True)
+        Global.My.Settings.exclude = oldExclude
+        Assert.Equal(1, D2F_Declarer.scannedResult(500000L).Count)
     End Sub
 
     <Theory>

@@ -102,6 +102,9 @@ Public Class ModulesTests
             .tbTarget.Text = Path.Combine(root, "src", "in")
             Using AnswerDialogs("", "OK")
                 Assert.False(SRCheckSettings())
+                ' The source itself, typed without a closing separator, is refused too.
+                .tbTarget.Text = Path.Combine(root, "src")
+                Assert.False(SRCheckSettings())
             End Using
             .tbTarget.Text = Path.Combine(root, "out")
             Assert.True(SRCheckSettings())
