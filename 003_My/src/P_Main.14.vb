@@ -71,7 +71,7 @@ Partial Public Class P_Main
     Public Sub tvBO_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles tvBO.AfterSelect
         ' Node names hold the full folder path, set when the node is created below.
         If Not FileIO.FileSystem.DirectoryExists(e.Node.Name) Then
-            MsgBox(Nosa("no_removed") & vbCrLf & e.Node.Name, 64)
+            MsgBox(Nosa("no_removed") & vbCrLf & e.Node.Name, MsgBoxStyle.Information)
             tvBO.SelectedNode.Remove()
         ElseIf e.Node.Nodes.Count <= 0 Then
             Dim FSOFolder As Folder = New FileSystemObject().GetFolder(e.Node.Name)
@@ -129,7 +129,7 @@ jump:
         With CType(sender, Control)
             If InStrings(.Name, {"bSRRename", "bSRRemove"}) Then
                 If cbSRSettings.Items.Count < 1 Then
-                    MsgBox(Nosa("no_data"), 64) : Exit Sub
+                    MsgBox(Nosa("no_data"), MsgBoxStyle.Information) : Exit Sub
                 End If
             End If
 

@@ -267,7 +267,7 @@ Partial Public Class P_Main
 
         Dim isc As Integer = tlvOP.CheckedItems.Count
         If isc < 1 Then
-            MsgBox(Nosa("check_one_item"), 64) : Exit Sub
+            MsgBox(Nosa("check_one_item"), MsgBoxStyle.Information) : Exit Sub
         End If
 
         OPSetEnabled(False)

@@ -10,12 +10,12 @@ Namespace My
             advKey.Close()
             If Not IsNothing(tr) Then
                 If CInt(tr) = 0 Then
-                    If MsgBox(Nosa("turnon_recent_we"), 35) = vbYes Then
+                    If MsgBox(Nosa("turnon_recent_we"), MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question) = vbYes Then
                         Microsoft.Win32.Registry.SetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", "Start_TrackDocs", 1, Microsoft.Win32.RegistryValueKind.DWord)
                     End If
                 End If
                 advKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced")
-                If CInt(advKey.GetValue("Start_TrackDocs")) = 0 Then MsgBox(Nosa("turn_recent_again_we"), 64)
+                If CInt(advKey.GetValue("Start_TrackDocs")) = 0 Then MsgBox(Nosa("turn_recent_again_we"), MsgBoxStyle.Information)
                 advKey.Close()
             End If
             Microsoft.Win32.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Policies\System", "EnableLinkedConnections", 1, Microsoft.Win32.RegistryValueKind.DWord)
