@@ -26,15 +26,20 @@ Public Class CleanerTests
         Next
         Dim oldTemp As String = Environment.GetEnvironmentVariable("TEMP")
         Environment.SetEnvironmentVariable("TEMP", temp)
-        With Cleaner()
-            .rbSys.Checked = True
-            .tvSys.Nodes.Clear()
-            .tvSys.Nodes.Add("sys.utf", "sys.utf").Checked = True
-            .bScan.PerformClick()
-        End With
+        ScanSystemItem("sys.utf")
         Environment.SetEnvironmentVariable("TEMP", oldTemp)
         Return temp
     End Function
+
+    ''' <summary>Scans the one given item of the System view, as a user ticks it and clicks Scan.</summary>
+    Private Shared Sub ScanSystemItem(typeID As String)
+        With Cleaner()
+            .rbSys.Checked = True
+            .tvSys.Nodes.Clear()
+            .tvSys.Nodes.Add(typeID, typeID).Checked = True
+            .bScan.PerformClick()
+        End With
+    End Sub
 
     <Fact>
     Public Sub CleanDeletesTheScannedFilesAndSumsThem()
@@ -55,14 +60,9 @@ Public Class CleanerTests
         File.WriteAllText(Path.Combine(root, "b.lo"), "")
         Dim oldRoot As String = Environment.GetEnvironmentVariable("SystemRoot")
         Environment.SetEnvironmentVariable("SystemRoot", root)
-        With Cleaner()
-            .rbSys.Checked = True
-            .tvSys.Nodes.Clear()
-            .tvSys.Nodes.Add("sys.wlf", "sys.wlf").Checked = True
-            .bScan.PerformClick()
-            Environment.SetEnvironmentVariable("SystemRoot", oldRoot)
-            Assert.Equal({Path.Combine(root, "a.log")}, .tlvSys.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(1).Text))
-        End With
+        ScanSystemItem("sys.wlf")
+        Environment.SetEnvironmentVariable("SystemRoot", oldRoot)
+        Assert.Equal({Path.Combine(root, "a.log")}, Cleaner().tlvSys.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(1).Text))
         Directory.Delete(root, True)
     End Sub
 
