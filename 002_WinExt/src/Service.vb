@@ -5,6 +5,7 @@ Imports System.Threading
 Public Class Service
     Inherits System.ServiceProcess.ServiceBase
 
+    Private _start As Thread
     Private _syncData As Thread
     Private _srNotChanged As Thread
     Private _srChanged As Thread
@@ -18,8 +19,8 @@ Public Class Service
     ''' </summary>
     Protected Overrides Sub OnStart(ByVal args() As String)
         On Error Resume Next
-        Dim th As New Thread(AddressOf StartThread)
-        th.Start()
+        _start = New Thread(AddressOf StartThread)
+        _start.Start()
     End Sub
 
     Private Sub StartThread()
@@ -30,8 +31,10 @@ Public Class Service
         AM_Declarer.logPath = P_Declarer.dataPath & IO.Path.DirectorySeparatorChar & "am"
         SR_Declarer.srConfigFile = P_Declarer.dataPath & "\sr.xml"
         ' Retries every 60 seconds until the settings folder exists and holds a matching file; the
-        ' path is rebuilt from path.ini on each pass.
+        ' path is rebuilt from path.ini on each pass. Under Mono, Abort does not end a loop under
+        ' On Error Resume Next: a stop ends the start here.
         Do
+            If (Thread.CurrentThread.ThreadState And ThreadState.AbortRequested) <> 0 Then Exit Sub
             P_Declarer.cfgPath = BRIROVO.Utility.TFile.ReadIni(P_Declarer.startPath & "path.ini", "Path", "settings")
             P_Declarer.cfgPath &= "\ZaldaNor_Software_Limited\"
             If FileIO.FileSystem.DirectoryExists(P_Declarer.cfgPath) = False Then
@@ -76,8 +79,11 @@ Public Class Service
 
     Protected Overrides Sub OnStop()
         On Error Resume Next
-        ' Watchers are disabled before the threads are aborted and before the stop line is
-        ' written. If start never reached a thread, On Error Resume Next skips that call.
+        ' The start thread is aborted first, so a start still waiting for the settings ends and
+        ' starts no monitoring later. Watchers are disabled before the other threads are aborted
+        ' and before the stop line is written. If start never reached a thread, On Error Resume
+        ' Next skips that call.
+        _start.Abort()
         AM_Monitor.StopMonitor()
         _syncData.Abort()
         _srNotChanged.Abort()

@@ -117,4 +117,20 @@ Public Class ServiceTests
             Directory.Delete(root, True)
         End Try
     End Sub
+
+    <Fact>
+    Public Sub StopEndsAStartStillWaitingForTheSettings()
+        Dim root As String = TempFolder(), ini As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "path.ini")
+        File.WriteAllText(ini, "[Path]" & vbLf & "data=" & root & vbLf & "settings=" & Path.Combine(root, "none") & vbLf)
+        Dim service As New Service, flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Try
+            GetType(Service).GetMethod("OnStart", flags).Invoke(service, {New String() {}})
+            Threading.Thread.Sleep(500)
+            GetType(Service).GetMethod("OnStop", flags).Invoke(service, Nothing)
+            Assert.True(CType(GetType(Service).GetField("_start", flags).GetValue(service), Threading.Thread).Join(5000))
+        Finally
+            File.Delete(ini)
+            Directory.Delete(root, True)
+        End Try
+    End Sub
 End Class
